@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# The steps a Windows installer would do, for this machine: the registry value every part reads
+# (HKLM\Software\LansaVik\ArchiveManager\InstLoc) and the install folder it names.
+# Usage: bash install.sh [install folder]   (default /opt/ArchiveManager)
+set -euo pipefail
+cd "$(dirname "$0")"
+INSTLOC="${1:-/opt/ArchiveManager}"
+mkdir -p "$INSTLOC"
+csharp -e "var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(@\"Software\LansaVik\ArchiveManager\"); k.SetValue(\"InstLoc\", @\"$INSTLOC\"); k.Close();"
