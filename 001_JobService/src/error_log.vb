@@ -15,7 +15,7 @@ Public Class error_log
 
     Sub New()
         ' The key is opened writable, although this class only reads from it.
-        regKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+        regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
         ' If InstLoc is not stored, the process's current directory is used as the footer image
         ' folder.
         InstLoc = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
