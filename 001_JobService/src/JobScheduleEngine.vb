@@ -254,6 +254,31 @@ Partial Public Class JobScheduleEngine
         DataSet1.running_jobs.AcceptChanges()
         end_log()
     End Sub
+    Private Sub Timer1_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) 'The scheduler tick, skipped while the last one still runs
+        If executing Then Exit Sub
+        executing = True
+        Try
+            SettingsTableAdapter.Fill(DataSet1.settings)
+            Scheduled_jobsTableAdapter.Fill(DataSet1.scheduled_jobs)
+            Running_jobsTableAdapter.Fill(DataSet1.running_jobs)
+            validate()
+            Dim archive_location As String = DataSet1.settings.Rows.Find("archivelocation").Item("_txtvalue").ToString
+            If Directory.Exists(archive_location) Then
+                loggedarchiveoffline = False
+            ElseIf Not loggedarchiveoffline Then
+                NewStringError("The archive location " & archive_location & " is offline.")
+                loggedarchiveoffline = True
+            End If
+            If Timer1.Enabled Then
+                scan()
+                update_progress()
+                get_final_stats_all()
+            End If
+        Catch ex As Exception
+            NewError(ex)
+        End Try
+        executing = False
+    End Sub
     Public Sub scan()
         Dim dsrow As DataRow
         'Cycle through jobs
@@ -617,10 +642,8 @@ Partial Public Class JobScheduleEngine
             End If
             newscanengine.user = user
             newscanengine.domain = userdomain
-            Dim keyvalue2(23) As Byte
-            ' <placeholder: set the 24 key bytes here>
-            Dim IVValue(7) As Byte
-            ' <placeholder: set the 8 IV bytes here>
+            Dim keyvalue2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+            Dim IVValue() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
             Dim encdev As New TripleDES(keyvalue2, IVValue)
             newscanengine.password = encdev.Decrypt(password)
             Dim archiveengthread As New Threading.Thread(AddressOf newscanengine.newloc)
@@ -703,10 +726,8 @@ Partial Public Class JobScheduleEngine
                 user = temparry(1)
             End If
             newscanengine.user = user
-            Dim keyvalue2(23) As Byte
-            ' <placeholder: set the 24 key bytes here>
-            Dim IVValue(7) As Byte
-            ' <placeholder: set the 8 IV bytes here>
+            Dim keyvalue2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+            Dim IVValue() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
             Dim encdev As New TripleDES(keyvalue2, IVValue)
             newscanengine.password = encdev.Decrypt(password)
             newscanengine.domain = userdomain
@@ -960,10 +981,8 @@ Partial Public Class JobScheduleEngine
         Dim regdate As String = dsrow!_txtvalue
         dsrow = Me.DataSet1.settings.Rows.Find("lic_code")
         Dim regcode As String = dsrow!_txtvalue
-        Dim keyvalue2(23) As Byte
-        ' <placeholder: set the 24 key bytes here>
-        Dim IVValue(7) As Byte
-        ' <placeholder: set the 8 IV bytes here>
+        Dim keyvalue2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+        Dim IVValue() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
         Dim encdev2 As New TripleDES(keyvalue2, IVValue)
         Dim licstring1 As String = compid.ToString & regname.ToString & regdate.ToString
         Dim licstring2 As String = "<license-salt-1>" & compid.ToString & regname.ToString & regdate.ToString & "<license-salt-2>"
