@@ -753,6 +753,7 @@ Public Class scheduled_engine_archive
             sddl = readSecurity.GetSecurityDescriptorSddlForm(section)
             writeSecurity.SetSecurityDescriptorSddlForm(sddl)
             IO.File.SetAccessControl(new_file, writeSecurity)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
         Catch ex As Exception
             Me.errorcount += 1
             errorlogfile.NewSpecificError("Could not set security on " & new_file & ". Please check that the account that this job is running as has sufficent permissions to the file.")
@@ -776,6 +777,7 @@ Public Class scheduled_engine_archive
                 d.SetAccessRuleProtection(True, True)
             End If
             t_from_dir.SetAccessControl(d)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
         Catch ex As Exception
             Me.errorcount += 1
             errorlogfile.NewSpecificError(ex.Message)
