@@ -74,7 +74,7 @@ Public Class Scheduled_engine_maintenance
             End If
             If System.IO.Directory.Exists(archiveloc) = True Then
                 Try
-                    dirs = My.Computer.FileSystem.GetDirectories(archiveloc)
+                    dirs = unc_listing.GetDirectories(archiveloc)
                     For Each thisnewdir As String In dirs
                         Dim newstreamwriter As New IO.StreamWriter(thisnewdir + "\amtestfile.txt")
                         newstreamwriter.WriteLine("sdf89wu32n0fw0u23jfdsnvvn0sd732r")
@@ -154,7 +154,7 @@ Public Class Scheduled_engine_maintenance
         End If
         If System.IO.Directory.Exists(archivefolder).Equals(True) And run.Equals(True) Then
             Try
-                Dim filesinthisdir As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(archivefolder)
+                Dim filesinthisdir As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = unc_listing.GetFiles(archivefolder)
                 For Each thisfile As String In filesinthisdir
                     Dim newfileinfo As New IO.FileInfo(thisfile)
                     If newfileinfo.Extension.ToString.ToLower.Equals(".bat") Then
@@ -182,7 +182,7 @@ Public Class Scheduled_engine_maintenance
             Dim skipsubdir As Boolean = False
             Dim sourcefolder As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
             Try
-                sourcefolder = My.Computer.FileSystem.GetDirectories(archivefolder)
+                sourcefolder = unc_listing.GetDirectories(archivefolder)
             Catch ex As Exception
                 errorlog.NewError(ex)
                 run = False
@@ -313,6 +313,7 @@ Public Class Scheduled_engine_maintenance
                 security_2.SetAccessRuleProtection(True, True)
             End If
             dirinfo2.SetAccessControl(security_2)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
         Catch ex As Exception
 
             errorlog.NewSpecificError(ex.Message)
@@ -328,6 +329,7 @@ Public Class Scheduled_engine_maintenance
             Dim source_secstring As String = source_file_secinfo.GetSecurityDescriptorSddlForm(sections)
             dest_secinfo.SetSecurityDescriptorSddlForm(source_secstring)
             System.IO.File.SetAccessControl(dest_file, dest_secinfo)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
         Catch ex As Exception
 
             run = False

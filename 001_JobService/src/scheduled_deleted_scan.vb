@@ -138,7 +138,7 @@ Public Class scheduled_deleted_scan
                 Dim files As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
                 Dim dirs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
                 Try
-                    files = My.Computer.FileSystem.GetFiles(folder)
+                    files = unc_listing.GetFiles(folder)
                 Catch ex As Exception
                     '   'error encountered how to deal with this be best to log it and purle slowy?
                     errorlogfile.NewError(ex)
@@ -165,7 +165,7 @@ Public Class scheduled_deleted_scan
 
                 System.Threading.Thread.Sleep(wait)
                 Try
-                    dirs = My.Computer.FileSystem.GetDirectories(folder)
+                    dirs = unc_listing.GetDirectories(folder)
 
                 Catch ex As Exception
                     '   'error encountered how to deal with this be best to log it and purle slowy?
@@ -651,6 +651,7 @@ Public Class scheduled_deleted_scan
             currentSD = orig_security.GetSecurityDescriptorSddlForm(accesssections)
             newFs.SetSecurityDescriptorSddlForm(currentSD)
             IO.File.SetAccessControl(new_file, newFs)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
         Catch ex As Exception
             errorcount += 1
             errorlogfile.NewSpecificError("Could not set security on " & new_file & ". Please check that the account that this job is running as has sufficent permissions to the file.")
@@ -669,7 +670,11 @@ Public Class scheduled_deleted_scan
         Dim FolderName2 As String = folder
         Dim dinfo2 As New System.IO.DirectoryInfo(FolderName2)
 
-        dSec = dInfo.GetAccessControl(directoryaccess)
+        Try
+            dSec = dInfo.GetAccessControl(directoryaccess)
+        Catch ex As PlatformNotSupportedException 'the file system holds no access rules to copy
+            Exit Sub
+        End Try
 
 
         Dim currentSD As String = dSec.GetSecurityDescriptorSddlForm(directoryaccess)
