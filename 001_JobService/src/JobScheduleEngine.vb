@@ -273,11 +273,48 @@ Partial Public Class JobScheduleEngine
                 scan()
                 update_progress()
                 get_final_stats_all()
+                start_maintenance(archive_location)
             End If
         Catch ex As Exception
             NewError(ex)
         End Try
         executing = False
+    End Sub
+    Private Sub start_maintenance(ByVal archive_location As String) 'Starts the maintenance run at its time of day, and the deleted file scan once the maintenance run has handed it files
+        Dim maintjob As DataRow = DataSet1.settings.Rows.Find("maintenance_job")
+        Dim scheduletime As Date = My.Computer.Clock.LocalTime.Date.Add(DateTime.Parse(maintjob!_txtvalue).TimeOfDay)
+        If maintjob!_boolvalue = True And maint_job_running = False And My.Computer.Clock.LocalTime > scheduletime And My.Computer.Clock.LocalTime < scheduletime.AddMinutes(1) Then
+            Dim user As String = DataSet1.settings.Rows.Find("maint_user").Item("_txtvalue").ToString
+            AccountsTableAdapter.Fill(Me.DataSet1.accounts)
+            Dim password As String = DataSet1.accounts.Rows.Find(user).Item("saved_password")
+            running_job_maint = New Scheduled_engine_maintenance
+            running_job_maint.openedby = Me
+            running_job_maint.archiveloc = archive_location
+            running_job_maint.wait = maintjob!_intvalue
+            running_job_maint.deleteremoved = DataSet1.settings.Rows.Find("maint_deletesyncenabled").Item("_boolvalue")
+            If user.IndexOf("\") <> -1 Then
+                running_job_maint.domain = user.Split("\")(0)
+                user = user.Split("\")(1)
+            End If
+            running_job_maint.user = user
+            Dim keyvalue2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+            Dim IVValue() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
+            running_job_maint.password = New TripleDES(keyvalue2, IVValue).Decrypt(password)
+            maint_job_running = True
+            Dim maintthread As New Threading.Thread(AddressOf running_job_maint.startjob)
+            maintthread.Start()
+        End If
+        If deletescanarray.Count > 0 And deletescannrunning = False And deletescanarrayupdating = False Then
+            deleted_scan_engine = New scheduled_deleted_scan
+            deleted_scan_engine.openedby = Me
+            deleted_scan_engine.filestocheck = New ArrayList(deletescanarray)
+            deleted_scan_engine.ds = DataSet1.Copy
+            deleted_scan_engine.archiveloc = archive_location
+            deleted_scan_engine.deletefiles = DataSet1.settings.Rows.Find("maint_deletesyncdelete").Item("_boolvalue")
+            deletescannrunning = True
+            Dim scanthread As New Threading.Thread(AddressOf deleted_scan_engine.startscan)
+            scanthread.Start()
+        End If
     End Sub
     Public Sub scan()
         Dim dsrow As DataRow
