@@ -365,6 +365,9 @@ Partial Public Class AMDB1DataSet
             MyBase.Columns.Add(Me.columnnotify_text5)
             Me.columnnotify_text6 = New Global.System.Data.DataColumn("notify_text6", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnnotify_text6)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnnotify_address}, true))
+            Me.columnnotify_address.AllowDBNull = false
+            Me.columnnotify_address.Unique = true
             Me.columnnotify_address.MaxLength = 100
             Me.columnnotify_text1.MaxLength = 100
             Me.columnnotify_text2.MaxLength = 100
