@@ -121,4 +121,21 @@ Public Class form_delete_archive_subfolder
 
     End Sub
 
+    Private Sub btn_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If delete_engine.running = True Then
+            delete_engine.run = False
+        ElseIf lstbx_archives.SelectedItem IsNot Nothing Then
+            chk_return_checked = chk_return.Checked
+            delete_engine.chk_return = chk_return_checked
+            delete_engine.wait = wait
+            delete_engine.instloc = instloc
+            delete_engine.current_archive = current_archive
+            delete_engine.subfolder = lstbx_archives.SelectedItem.ToString
+            delete_engine.run = True
+            delete_engine.running = True
+            Dim engine_runner As New System.Threading.Thread(AddressOf delete_engine.start)
+            engine_runner.Start()
+        End If
+    End Sub
+
 End Class
