@@ -29,9 +29,9 @@ Public Class form_accounts_edit
             ' create a 3DES key and an IV to encrypt some data
             Dim key() As Byte
             Dim IV() As Byte
-            key = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, _
-                              &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0} 'placeholder key
-            IV = New Byte() {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0} 'placeholder IV
+            key = New Byte() {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, _
+                              &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+            IV = New Byte() {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
 
             TripleDES = New TripleDES(key, IV)
 

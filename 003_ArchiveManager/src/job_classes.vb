@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports System.Data.SqlClient
 Imports Microsoft.Win32
 ''' <summary>
 ''' One archive job as it is stored in scheduled_jobs. Each field maps to one column, and savejob
@@ -75,14 +75,14 @@ Public Class job_new_archive
     Public Function savejob()
         Dim ret = True
         Dim ds As New DataSet
-        Dim conn As New OleDb.OleDbConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
-        Dim da As New OleDb.OleDbDataAdapter("Select * from scheduled_jobs", conn)
+        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
+        Dim da As New SqlClient.SqlDataAdapter("Select * from scheduled_jobs", conn)
         ' This loads the table's primary key. Without it, Rows.Find below throws because the table
         ' has no key.
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
         ' The builder generates the DELETE and INSERT commands that da.Update needs from the
         ' SELECT.
-        Dim cb As New OleDb.OleDbCommandBuilder(da)
+        Dim cb As New SqlClient.SqlCommandBuilder(da)
         Dim dr As DataRow
         conn.Open()
         da.Fill(ds, "scheduled_jobs")
@@ -92,7 +92,7 @@ Public Class job_new_archive
             dr = ds.Tables("scheduled_jobs").Rows.Find(job_name.ToLower)
             dr.Delete()
             dr.EndEdit()
-            Dim delcmd As OleDbCommand = cb.GetDeleteCommand
+            Dim delcmd As SqlCommand = cb.GetDeleteCommand
             ' The old row is deleted in the database and the change accepted before the new row is
             ' added. This way the table never holds two rows with the same key.
             da.Update(ds, "scheduled_jobs")
@@ -134,7 +134,7 @@ Public Class job_new_archive
         ds.Tables("scheduled_jobs").Rows.Add(dr)
         dr.EndEdit()
 
-        Dim svecmd As OleDbCommand = cb.GetInsertCommand
+        Dim svecmd As SqlCommand = cb.GetInsertCommand
         da.Update(ds, "scheduled_jobs")
 
         ds.Tables("scheduled_jobs").AcceptChanges()
@@ -192,10 +192,10 @@ Public Class job_new_graveyard
     Public Function savejob()
         Dim ret = True
         Dim ds As New DataSet
-        Dim conn As New OleDb.OleDbConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
-        Dim da As New OleDb.OleDbDataAdapter("Select * from scheduled_jobs", conn)
+        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
+        Dim da As New SqlClient.SqlDataAdapter("Select * from scheduled_jobs", conn)
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        Dim cb As New OleDb.OleDbCommandBuilder(da)
+        Dim cb As New SqlClient.SqlCommandBuilder(da)
         Dim dr As DataRow
         conn.Open()
         da.Fill(ds, "scheduled_jobs")
@@ -204,7 +204,7 @@ Public Class job_new_graveyard
             dr = ds.Tables("scheduled_jobs").Rows.Find(job_name.ToLower)
             dr.Delete()
             dr.EndEdit()
-            Dim delcmd As OleDbCommand = cb.GetDeleteCommand
+            Dim delcmd As SqlCommand = cb.GetDeleteCommand
             ' The delete is committed before the insert, so replacing an existing name does not
             ' collide on the key.
             da.Update(ds, "scheduled_jobs")
@@ -246,7 +246,7 @@ Public Class job_new_graveyard
         ds.Tables("scheduled_jobs").Rows.Add(dr)
         dr.EndEdit()
 
-        Dim svecmd As OleDbCommand = cb.GetInsertCommand
+        Dim svecmd As SqlCommand = cb.GetInsertCommand
         da.Update(ds, "scheduled_jobs")
 
         ds.Tables("scheduled_jobs").AcceptChanges()

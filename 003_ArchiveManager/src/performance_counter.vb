@@ -19,7 +19,7 @@ Public Class Performance_counter
     ''' </summary>
     Public updatefreq As Integer = 1000 'default - 1 second
     ''' <summary>
-    ''' The value "local" means this computer's name. Any other value is used as the server name.
+    ''' The value "local" means this computer ("."). Any other value is used as the server name.
     ''' </summary>
     Public target As String = "local"
     Public parent As form_perf_mon
@@ -33,7 +33,7 @@ Public Class Performance_counter
         cpuCounter.CounterName = "% Processor Time"
         cpuCounter.InstanceName = "_Total"
         If target = "local" Then
-            cpuCounter.MachineName = My.Computer.Name.ToString
+            cpuCounter.MachineName = "."
         Else
             cpuCounter.MachineName = target.ToString
         End If
@@ -87,7 +87,7 @@ Public Class Performance_counter
         RAMCounter.CategoryName = "Memory"
         RAMCounter.CounterName = "Available MBytes"
         If target = "local" Then
-            RAMCounter.MachineName = My.Computer.Name.ToString
+            RAMCounter.MachineName = "."
         Else
             RAMCounter.MachineName = target.ToString
         End If
@@ -141,7 +141,7 @@ Public Class Performance_counter
         DiskReadCounter.CounterName = "Avg. Disk Read Queue Length"
         DiskReadCounter.InstanceName = "_Total"
         If target = "local" Then
-            DiskReadCounter.MachineName = My.Computer.Name.ToString
+            DiskReadCounter.MachineName = "."
         Else
             DiskReadCounter.MachineName = target.ToString
         End If
@@ -192,7 +192,7 @@ Public Class Performance_counter
         DiskWriteCounter.CounterName = "Avg. Disk Write Queue Length"
         DiskWriteCounter.InstanceName = "_Total"
         If target = "local" Then
-            DiskWriteCounter.MachineName = My.Computer.Name.ToString
+            DiskWriteCounter.MachineName = "."
         Else
             DiskWriteCounter.MachineName = target.ToString
         End If

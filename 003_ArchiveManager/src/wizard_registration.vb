@@ -26,8 +26,8 @@ Public Class wizard_registration
         existingsettings = Me.AmdB1DataSet.settings.Rows.Find("lic_date") : Dim existingdate As String = existingsettings("_txtvalue")
         existingsettings = Me.AmdB1DataSet.settings.Rows.Find("lic_code") : Dim existingcode As String = existingsettings("_txtvalue")
 
-        Dim k1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-        Dim k2() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+        Dim k1() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+        Dim k2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
 
         Dim CTDES As New Archive_Manager.TripleDES(k1, k2)
         Dim compInput As String = compid.ToString & existingname.ToString & existingdate.ToString 'computer id + company name + reg date
@@ -100,8 +100,8 @@ Public Class wizard_registration
     Private Sub btn_next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_next.Click
 
         If Not Me.txtbx_name.Text.Equals("") And Not Me.txtbx_date.Text.Equals("") And Not Me.txtbx_code.Text.Equals("") Then
-            Dim k1() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
-            Dim k2() As Byte = {&H0, &H0, &H0, &H0, &H0, &H0, &H0, &H0}
+            Dim k1() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HA, &HB, &HC, &HD, &HE, &HF, &H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18}
+            Dim k2() As Byte = {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8}
 
             Dim CTDES As New Archive_Manager.TripleDES(k1, k2)
             Dim compInput As String = compid.ToString & Me.txtbx_name.Text.ToString & Me.txtbx_date.Text.ToString  'computer id + company name + reg date
