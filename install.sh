@@ -7,3 +7,8 @@ cd "$(dirname "$0")"
 INSTLOC="${1:-/opt/ArchiveManager}"
 mkdir -p "$INSTLOC"
 csharp -e "var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(@\"Software\LansaVik\ArchiveManager\"); k.SetValue(\"InstLoc\", @\"$INSTLOC\"); k.Close();"
+# The database files: AMDB1.mdf made afresh from the schema script in the SQL Server stand-in's
+# format (SQLite; stubs/sqlserver), and AMDB1_log.ldf (empty: the stand-in keeps no separate log).
+rm -f "$INSTLOC/AMDB1.mdf" "$INSTLOC/AMDB1_log.ldf"
+sqlite3 "$INSTLOC/AMDB1.mdf" < 002_DBinstall/src/AMDB1.sql
+: > "$INSTLOC/AMDB1_log.ldf"

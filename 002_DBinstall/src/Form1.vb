@@ -25,10 +25,10 @@ Public Class Form1
         Catch ex As Exception
 
         End Try
-        ' There is no timeout here, so this blocks until the service reports Stopped. It returns
-        ' at once if the service was already stopped.
-        sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
         Try
+            ' There is no timeout here, so this blocks until the service reports Stopped. It returns
+            ' at once if the service was already stopped, and throws if the service can't be queried.
+            sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
             sc.Start()
         Catch ex As Exception
             ' The message box blocks, which gives the user time to start the service before the
