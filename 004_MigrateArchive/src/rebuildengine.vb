@@ -76,8 +76,8 @@ Public Class rebuildengine
                 If run Then processnewfolder(tlrecord, tlrecord)
             Next
         End If
-        ' Form updates, result messages and the service start only happen while run is still True.
-        If run Then
+        ' running stays True until this block ends, so a run stopped at 20 errors still reports.
+        If running Then
             Openedby.Timer1.Stop()
             Openedby.Button3.Enabled = True
             Openedby.lbl_item.Text = "Operation Complete"
@@ -608,7 +608,12 @@ Public Class rebuildengine
         ' When wait is 0, this call only yields the thread.
         Thread.Sleep(wait)
         Dim sectype As AccessControlSections = AccessControlSections.Access
-        Dim original_ACL As FileSecurity = System.IO.File.GetAccessControl(orig_file, sectype)
+        Dim original_ACL As FileSecurity
+        Try
+            original_ACL = System.IO.File.GetAccessControl(orig_file, sectype)
+        Catch ex As PlatformNotSupportedException When System.IO.File.Exists(orig_file)
+            Return 'this file system keeps no access rules to copy
+        End Try
         Dim newacl As New FileSecurity
         Dim newacl_sddl As String = original_ACL.GetSecurityDescriptorSddlForm(sectype)
         newacl.SetSecurityDescriptorSddlForm(newacl_sddl)
