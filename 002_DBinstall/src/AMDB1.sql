@@ -153,6 +153,7 @@ INSERT INTO settings (_setting, _txtvalue, _intvalue, _boolvalue) VALUES ('lic_n
 INSERT INTO settings (_setting, _txtvalue, _intvalue, _boolvalue) VALUES ('lic_date', '', 0, 0);
 INSERT INTO settings (_setting, _txtvalue, _intvalue, _boolvalue) VALUES ('lic_code', '', 0, 0);
 
--- No mail server set up: the service sends no completion mail while these say "not set".
+-- No mail server set up: the service sends no completion mail while the server is "not set".
+-- Level and authentication hold items of the notifications form's lists, which it selects on load.
 INSERT INTO notify_servers (notify_id, notify_servername, notify_username, notify_password, notify_level, notify_authentication, notify_text2, notify_text3, notify_text4)
-VALUES ('1', 'not set', 'not set', 'not set', 'not set', 'not set', 'not set', 'not set', 'not set');
+VALUES ('1', 'not set', 'not set', 'not set', 'Errors only - with log', 'Integrated/None', 'not set', 'not set', 'not set');
