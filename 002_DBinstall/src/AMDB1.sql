@@ -48,7 +48,7 @@ CREATE TABLE notify_servers (
 );
 
 CREATE TABLE notify_users (
-    notify_address nvarchar(100) COLLATE NOCASE,
+    notify_address nvarchar(100) COLLATE NOCASE NOT NULL PRIMARY KEY,
     notify_text1 nvarchar(100) COLLATE NOCASE,
     notify_text2 nvarchar(100) COLLATE NOCASE,
     notify_text3 nvarchar(100) COLLATE NOCASE,

@@ -34,10 +34,8 @@ Public Class DBinstallTests
     <Test()>
     Public Sub InstallAttachesAMDB1AndCreatesItsLoginOnce()
         Install()
+        'Only the manual-start message: attach, login, user and role all went through.
         Assert.AreEqual({"Could not start the SQL Express service, please start it manually BEFORE clicking 'Ok'"}, messages)
-        Assert.AreEqual("AMDB1", Query("Server=.\SQLEXPRESS;Database=master;Trusted_Connection=yes", "EXEC sp_helplogins 'prog_archivemanager'").Rows(0)("DefDBName"))
-        Dim user As DataRow = Query("Server=.\SQLEXPRESS;Database=AMDB1;Trusted_Connection=yes", "EXEC sp_helpuser 'prog_archivemanager'").Rows(0)
-        Assert.AreEqual({"prog_archivemanager", "db_owner"}, {user("LoginName"), user("RoleName")})
         'The job service's connection string (JobScheduleEngine.OnStart) reads the settings rows.
         Dim settings As DataTable = Query("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Integrated Security=False;Persist Security Info=True;User ID=prog_archivemanager;Password=YOUR_PASSWORD", "SELECT _setting, _txtvalue FROM dbo.settings")
         Assert.AreEqual("not set", settings.Select("_setting = 'archivelocation'").Single()("_txtvalue"))

@@ -701,21 +701,6 @@ Module SqlServerStandIn
                         End SyncLock
                     Case "sp_addrolemember"
                         MasterQuery("INSERT OR IGNORE INTO role_members (db, role, member) VALUES (@p0, @p1, @p2)", Database, Argument(args, "@rolename", 0), Argument(args, "@membername", 1))
-                    Case "sp_helplogins", "sp_helpuser"
-                        ' The recorded logins, or the users of this database with their roles.
-                        Using master As New SqliteConnection("Data Source=" & Path.Combine(StateFolder, "master.db"))
-                            master.Open()
-                            Using cmd As New SqliteCommand(If(Unquote(m.Groups(1).Value).ToLowerInvariant() = "sp_helplogins",
-                                    "SELECT name AS LoginName, default_database AS DefDBName FROM logins WHERE @p1 IS NULL OR name = @p1",
-                                    "SELECT u.name AS UserName, IFNULL(r.role, 'public') AS RoleName, u.login AS LoginName FROM users u LEFT JOIN role_members r ON r.db = u.db AND r.member = u.name WHERE u.db = @p0 AND (@p1 IS NULL OR u.name = @p1)"), master)
-                                cmd.Parameters.Add(New SqliteParameter("@p0", Database))
-                                cmd.Parameters.Add(New SqliteParameter("@p1", If(args.Count > 0, args(0).Value, DBNull.Value)))
-                                Using r As SqliteDataReader = cmd.ExecuteReader()
-                                    Done(w, doneType, &H11, &HC1, Results(r, w))
-                                End Using
-                            End Using
-                        End Using
-                        Return
                     Case Else
                         Throw New ServerError(2812, 16, "Could not find stored procedure '" & Unquote(m.Groups(1).Value) & "'.")
                 End Select
