@@ -201,7 +201,7 @@ Public Class scheduled_engine_archive
 
 
                 Try
-                    files = My.Computer.FileSystem.GetFiles(Me.orig_source)
+                    files = unc_listing.GetFiles(Me.orig_source)
 
 
                     For Each file In files
@@ -265,7 +265,7 @@ Public Class scheduled_engine_archive
                 Dim subdirs As ReadOnlyCollection(Of String)
                 'check if the current folder is in the progavoid list
                 Try
-                    subdirs = My.Computer.FileSystem.GetDirectories(Me.orig_source)
+                    subdirs = unc_listing.GetDirectories(Me.orig_source)
 
                     For Each fold In subdirs
                         If debug = True Then
@@ -345,7 +345,7 @@ Public Class scheduled_engine_archive
                 Call match_folder_security(sourcefolder, destfolder, True)
 
                 Dim files As ReadOnlyCollection(Of String)
-                files = My.Computer.FileSystem.GetFiles(sourcefolder)
+                files = unc_listing.GetFiles(sourcefolder)
                 For Each fname In files
 
                     If debug = True Then
@@ -418,7 +418,7 @@ Public Class scheduled_engine_archive
             Try
 
                 Dim subdirectories As ReadOnlyCollection(Of String)
-                subdirectories = My.Computer.FileSystem.GetDirectories(sourcefolder)
+                subdirectories = unc_listing.GetDirectories(sourcefolder)
                 'exclusions chk
                 For Each subfold In subdirectories
 

@@ -3,9 +3,9 @@ Imports System.Collections.ObjectModel
 ''' <summary>
 ''' Under Mono, My.Computer.FileSystem.GetFiles and GetDirectories list a folder named by a UNC
 ''' path ("\\host\share\folder") with Linux paths ("/host/share/folder/name"), where Windows gives
-''' "\\host\share\folder\name". The maintenance run and the deleted-file scan map archive paths to
-''' their sources by text, so they list through these, which name each entry under the folder as
-''' it was given.
+''' "\\host\share\folder\name". The archive run matches exclusions, and the maintenance run and the
+''' deleted-file scan map archive paths to their sources, by text, so they list through these,
+''' which name each entry under the folder as it was given.
 ''' </summary>
 Module unc_listing
     Public Function GetFiles(ByVal folder As String) As ReadOnlyCollection(Of String)
