@@ -33,14 +33,14 @@ Partial Class form_accounts_delete
         '
         'lstbx_accounts
         '
-        Me.lstbx_accounts.DataSource = Me.AmdB1DataSet
-        Me.lstbx_accounts.DisplayMember = "accounts.saved_username"
+        Me.lstbx_accounts.DataSource = Me.AmdB1DataSet.accounts
+        Me.lstbx_accounts.DisplayMember = "saved_username"
         Me.lstbx_accounts.FormattingEnabled = True
         Me.lstbx_accounts.Location = New System.Drawing.Point(12, 53)
         Me.lstbx_accounts.Name = "lstbx_accounts"
         Me.lstbx_accounts.Size = New System.Drawing.Size(275, 160)
         Me.lstbx_accounts.TabIndex = 0
-        Me.lstbx_accounts.ValueMember = "accounts.saved_username"
+        Me.lstbx_accounts.ValueMember = "saved_username"
         '
         'Label1
         '

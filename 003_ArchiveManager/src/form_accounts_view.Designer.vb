@@ -71,14 +71,14 @@ Partial Class form_accounts_view
         '
         'ListBox1
         '
-        Me.ListBox1.DataSource = Me.AmdB1DataSet
-        Me.ListBox1.DisplayMember = "accounts.saved_username"
+        Me.ListBox1.DataSource = Me.AmdB1DataSet.accounts
+        Me.ListBox1.DisplayMember = "saved_username"
         Me.ListBox1.FormattingEnabled = True
         Me.ListBox1.Location = New System.Drawing.Point(13, 13)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(321, 160)
         Me.ListBox1.TabIndex = 5
-        Me.ListBox1.ValueMember = "accounts.saved_username"
+        Me.ListBox1.ValueMember = "saved_username"
         '
         'AmdB1DataSet
         '

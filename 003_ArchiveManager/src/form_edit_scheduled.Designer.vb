@@ -98,14 +98,14 @@ Partial Class form_edit_scheduled
         '
         'lstbx_username
         '
-        Me.lstbx_username.DataSource = Me.AmdB1DataSet
-        Me.lstbx_username.DisplayMember = "accounts.saved_username"
+        Me.lstbx_username.DataSource = Me.AmdB1DataSet.accounts
+        Me.lstbx_username.DisplayMember = "saved_username"
         Me.lstbx_username.FormattingEnabled = True
         Me.lstbx_username.Location = New System.Drawing.Point(98, 82)
         Me.lstbx_username.Name = "lstbx_username"
         Me.lstbx_username.Size = New System.Drawing.Size(157, 56)
         Me.lstbx_username.TabIndex = 149
-        Me.lstbx_username.ValueMember = "accounts.saved_username"
+        Me.lstbx_username.ValueMember = "saved_username"
         '
         'AmdB1DataSet
         '

@@ -30,15 +30,15 @@ Partial Class form_filetypes_delete
         '
         'ListBox1
         '
-        Me.ListBox1.DataSource = Me.AmdB1DataSet
-        Me.ListBox1.DisplayMember = "extensions._extension"
+        Me.ListBox1.DataSource = Me.AmdB1DataSet.extensions
+        Me.ListBox1.DisplayMember = "_extension"
         Me.ListBox1.FormattingEnabled = True
         Me.ListBox1.Location = New System.Drawing.Point(13, 13)
         Me.ListBox1.MultiColumn = True
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(317, 264)
         Me.ListBox1.TabIndex = 0
-        Me.ListBox1.ValueMember = "extensions._extension"
+        Me.ListBox1.ValueMember = "_extension"
         '
         'btn_close
         '

@@ -94,14 +94,14 @@ Partial Class form_maintenance
         '
         'lstbx_username
         '
-        Me.lstbx_username.DataSource = Me.AmdB1DataSet
-        Me.lstbx_username.DisplayMember = "accounts.saved_username"
+        Me.lstbx_username.DataSource = Me.AmdB1DataSet.accounts
+        Me.lstbx_username.DisplayMember = "saved_username"
         Me.lstbx_username.FormattingEnabled = True
         Me.lstbx_username.Location = New System.Drawing.Point(145, 285)
         Me.lstbx_username.Name = "lstbx_username"
         Me.lstbx_username.Size = New System.Drawing.Size(186, 56)
         Me.lstbx_username.TabIndex = 12
-        Me.lstbx_username.ValueMember = "accounts.saved_username"
+        Me.lstbx_username.ValueMember = "saved_username"
         '
         'AmdB1DataSet
         '

@@ -101,15 +101,15 @@ Partial Class form_notifications
         '
         'lstbx_notifyusers
         '
-        Me.lstbx_notifyusers.DataSource = Me.AmdB1DataSet
-        Me.lstbx_notifyusers.DisplayMember = "notify_users.notify_address"
+        Me.lstbx_notifyusers.DataSource = Me.AmdB1DataSet.notify_users
+        Me.lstbx_notifyusers.DisplayMember = "notify_address"
         Me.lstbx_notifyusers.FormattingEnabled = True
         Me.lstbx_notifyusers.Location = New System.Drawing.Point(9, 61)
         Me.lstbx_notifyusers.MultiColumn = True
         Me.lstbx_notifyusers.Name = "lstbx_notifyusers"
         Me.lstbx_notifyusers.Size = New System.Drawing.Size(322, 147)
         Me.lstbx_notifyusers.TabIndex = 92
-        Me.lstbx_notifyusers.ValueMember = "notify_users.notify_address"
+        Me.lstbx_notifyusers.ValueMember = "notify_address"
         '
         'GroupBox2
         '

@@ -612,15 +612,15 @@ Partial Class wizard_new_archive_job
         '
         'lstbx_username
         '
-        Me.lstbx_username.DataSource = Me.AmdB1DataSet
-        Me.lstbx_username.DisplayMember = "accounts.saved_username"
+        Me.lstbx_username.DataSource = Me.AmdB1DataSet.accounts
+        Me.lstbx_username.DisplayMember = "saved_username"
         Me.lstbx_username.FormattingEnabled = True
         Me.lstbx_username.Location = New System.Drawing.Point(7, 20)
         Me.lstbx_username.MultiColumn = True
         Me.lstbx_username.Name = "lstbx_username"
         Me.lstbx_username.Size = New System.Drawing.Size(275, 95)
         Me.lstbx_username.TabIndex = 4
-        Me.lstbx_username.ValueMember = "accounts.saved_username"
+        Me.lstbx_username.ValueMember = "saved_username"
         '
         'AmdB1DataSet
         '

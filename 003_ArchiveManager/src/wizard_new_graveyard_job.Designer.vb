@@ -310,9 +310,9 @@ Partial Class wizard_new_graveyard_job
         '
         'lstbx_username
         '
-        Me.lstbx_username.DataSource = Me.AmdB1DataSet
-        Me.lstbx_username.DisplayMember = "accounts.saved_username"
-        Me.lstbx_username.ValueMember = "accounts.saved_username"
+        Me.lstbx_username.DataSource = Me.AmdB1DataSet.accounts
+        Me.lstbx_username.DisplayMember = "saved_username"
+        Me.lstbx_username.ValueMember = "saved_username"
         Me.lstbx_username.FormattingEnabled = True
         Me.lstbx_username.Location = New System.Drawing.Point(40, 170)
         Me.lstbx_username.Name = "lstbx_username"

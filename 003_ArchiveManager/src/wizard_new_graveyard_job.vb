@@ -18,7 +18,7 @@ Public Class wizard_new_graveyard_job
         If System.IO.Directory.Exists(archive) Then
             For Each dir As String In My.Computer.FileSystem.GetDirectories(archive)
                 If Not My.Computer.FileSystem.GetName(dir).ToLower.Equals("iconfiles") Then
-                    lstbx_source.Items.Add(dir)
+                    lstbx_source.Items.Add(archive & "\" & My.Computer.FileSystem.GetName(dir))
                 End If
             Next
         End If
