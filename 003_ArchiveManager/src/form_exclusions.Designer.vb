@@ -125,7 +125,7 @@ Partial Class form_exclusions
         '
         'PathDataGridViewTextBoxColumn
         '
-        Me.PathDataGridViewTextBoxColumn.DataPropertyName = "Path"
+        Me.PathDataGridViewTextBoxColumn.DataPropertyName = "_path"
         Me.PathDataGridViewTextBoxColumn.HeaderText = "Excluded Path"
         Me.PathDataGridViewTextBoxColumn.MinimumWidth = 470
         Me.PathDataGridViewTextBoxColumn.Name = "PathDataGridViewTextBoxColumn"

@@ -7,7 +7,7 @@ Public Class form_filetypes_add
         If txtbx_extension.Text.IndexOf(".").Equals(0) = False Then
             valid = False
         End If
-        If txtbx_extension.Text.LastIndexOf(".").Equals(0) = True Then
+        If txtbx_extension.Text.LastIndexOf(".").Equals(0) = False Then
             valid = False
         End If
         If valid = True Then
