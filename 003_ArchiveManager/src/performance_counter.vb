@@ -32,11 +32,6 @@ Public Class Performance_counter
         cpuCounter.CategoryName = "Processor"
         cpuCounter.CounterName = "% Processor Time"
         cpuCounter.InstanceName = "_Total"
-        If target = "local" Then
-            cpuCounter.MachineName = "."
-        Else
-            cpuCounter.MachineName = target.ToString
-        End If
         ' Maximum is set before any Value is assigned, because a Value outside Minimum..Maximum
         ' throws.
         proc_util_updateobject.Maximum = 100
@@ -45,6 +40,11 @@ Public Class Performance_counter
         ''THIS IS WHERE THE COUNTING TAKES PLACES###########
         Do While parent.set_run = True
             Try
+                If target = "local" Then
+                    cpuCounter.MachineName = "."
+                Else
+                    cpuCounter.MachineName = target.ToString
+                End If
                 ' For this rate counter the first NextValue returns 0, so the first sample shows
                 ' an empty bar. Assigning the Single to an Integer rounds it, e.g. 79.6 becomes 80
                 ' and turns the bar red.
@@ -86,11 +86,6 @@ Public Class Performance_counter
         Dim RAMCounter As New PerformanceCounter()
         RAMCounter.CategoryName = "Memory"
         RAMCounter.CounterName = "Available MBytes"
-        If target = "local" Then
-            RAMCounter.MachineName = "."
-        Else
-            RAMCounter.MachineName = target.ToString
-        End If
         ' The bar tops out at 250 MB, so 250 MB or more of free memory shows as a full green bar.
         ram_avail_updateobject.Maximum = 250
         ram_avail_updateobject.Minimum = 0
@@ -100,6 +95,11 @@ Public Class Performance_counter
         ''THIS IS WHERE THE COUNTING TAKES PLACES###########
         Do While parent.set_run = True
             Try
+                If target = "local" Then
+                    RAMCounter.MachineName = "."
+                Else
+                    RAMCounter.MachineName = target.ToString
+                End If
                 ' Available MBytes is a point-in-time count, so unlike the processor counter its
                 ' first sample is already meaningful.
                 calculator = RAMCounter.NextValue
@@ -140,17 +140,17 @@ Public Class Performance_counter
         DiskReadCounter.CategoryName = "PhysicalDisk"
         DiskReadCounter.CounterName = "Avg. Disk Read Queue Length"
         DiskReadCounter.InstanceName = "_Total"
-        If target = "local" Then
-            DiskReadCounter.MachineName = "."
-        Else
-            DiskReadCounter.MachineName = target.ToString
-        End If
         disk_read_updateobject.Maximum = 250
         disk_read_updateobject.Minimum = 0
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
         ''THIS IS WHERE THE COUNTING TAKES PLACES###########
         Do While parent.set_run = True
             Try
+                If target = "local" Then
+                    DiskReadCounter.MachineName = "."
+                Else
+                    DiskReadCounter.MachineName = target.ToString
+                End If
                 ' Queue length averages are fractional and are rounded to a whole number, e.g. 0.4
                 ' shows as 0 and 1.6 as 2.
                 calculator = DiskReadCounter.NextValue
@@ -191,17 +191,17 @@ Public Class Performance_counter
         DiskWriteCounter.CategoryName = "PhysicalDisk"
         DiskWriteCounter.CounterName = "Avg. Disk Write Queue Length"
         DiskWriteCounter.InstanceName = "_Total"
-        If target = "local" Then
-            DiskWriteCounter.MachineName = "."
-        Else
-            DiskWriteCounter.MachineName = target.ToString
-        End If
         disk_write_updateobject.Maximum = 250
         disk_write_updateobject.Minimum = 0
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
         ''THIS IS WHERE THE COUNTING TAKES PLACES###########
         Do While parent.set_run = True
             Try
+                If target = "local" Then
+                    DiskWriteCounter.MachineName = "."
+                Else
+                    DiskWriteCounter.MachineName = target.ToString
+                End If
                 calculator = DiskWriteCounter.NextValue
                 If calculator > 250 Then
                     calculator = 250
