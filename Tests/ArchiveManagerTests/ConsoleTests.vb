@@ -8,8 +8,12 @@ Public Class ConsoleTests
     Shared ReadOnly Share As String = "/" & Environment.MachineName & "/am"
     Shared ReadOnly Crypt As New TripleDES({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
 
+    Dim settings, server As DataTable
+
     <OneTimeSetUp()>
     Public Sub Prepare()
+        settings = Query("SELECT * FROM settings")
+        server = Query("SELECT * FROM notify_servers")
         For Each folder As String In {"a", "src", "excl", "grave"}
             Directory.CreateDirectory(Share & "/" & folder)
         Next
@@ -17,6 +21,20 @@ Public Class ConsoleTests
         Exec("UPDATE settings SET _boolvalue = 0 WHERE _setting = 'show_welcome'")
         Exec("DELETE FROM accounts")
         Exec("INSERT INTO accounts (saved_username, saved_password) VALUES ('svc', @p0)", Crypt.Encrypt("pw"))
+    End Sub
+
+    'Leaves the database as the other parts' tests find it.
+    <OneTimeTearDown()>
+    Public Sub Restore()
+        For Each r As DataRow In settings.Rows
+            Exec("UPDATE settings SET _txtvalue = @p0, _intvalue = @p1, _boolvalue = @p2 WHERE _setting = @p3", r("_txtvalue"), r("_intvalue"), r("_boolvalue"), r("_setting"))
+        Next
+        For Each r As DataRow In server.Rows
+            Exec("UPDATE notify_servers SET notify_servername = @p0, notify_level = @p1, notify_authentication = @p2, notify_text2 = @p3 WHERE notify_id = @p4", r("notify_servername"), r("notify_level"), r("notify_authentication"), r("notify_text2"), r("notify_id"))
+        Next
+        For Each table As String In {"accounts", "scheduled_jobs", "running_jobs", "exclusions", "notify_users"}
+            Exec("DELETE FROM " & table)
+        Next
     End Sub
 
     <SetUp()>
