@@ -981,12 +981,13 @@ Partial Public Class JobScheduleEngine
                         End If
                         For Each User As DataRow In DataSet1.notify_users.Rows
                             mailmsg = New System.Net.Mail.MailMessage(notifyserver.Item("notify_text2"), User.Item(0), "Job completion report for job - " & scheduledrow.Item(0), "Archive Manager completion report for " & scheduledrow.Item(0) & ". The job has completed with a final status of " & scheduledrow.Item(12))
-                            If scheduledrow.Item(12).Equals("Errors") Then
+                            If scheduledrow.Item(12).Equals("errors") Then
                                 mailmsg.Priority = Net.Mail.MailPriority.High
-                            ElseIf scheduledrow.Item(12).Equals("Success") Then
+                            ElseIf scheduledrow.Item(12).Equals("success") Then
                                 mailmsg.Priority = Net.Mail.MailPriority.Normal
                             End If
                             If notifyserver.Item(4).ToString.ToLower.Equals("errors only - with log") Or notifyserver.Item(4).ToString.ToLower.Equals("all - with log") Then
+                                attach.ContentStream.Position = 0
                                 mailmsg.Attachments.Add(attach)
                             End If
                             smtpclient.Send(mailmsg)
