@@ -103,7 +103,7 @@ Public Class Form1
                 If myConnection.State = ConnectionState.Closed Then
                     myConnection.Open()
                 End If
-                myCommand = New SqlClient.SqlCommand("CREATE LOGIN [prog_archivemanager] WITH PASSWORD=N'<password>', DEFAULT_DATABASE=[AMDB1], CHECK_EXPIRATION=OFF, CHECK_POLICY=OFF", myConnection)
+                myCommand = New SqlClient.SqlCommand("CREATE LOGIN [prog_archivemanager] WITH PASSWORD=N'YOUR_PASSWORD', DEFAULT_DATABASE=[AMDB1], CHECK_EXPIRATION=OFF, CHECK_POLICY=OFF", myConnection)
                 myCommand.ExecuteNonQuery()
             Catch ex As Exception
                 EventLog.WriteEntry("ArchiveManager", "Error(s) encountered creating prog_archivemanager sql login." & ex.Message, EventLogEntryType.Error, 1000)

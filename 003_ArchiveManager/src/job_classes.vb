@@ -75,7 +75,7 @@ Public Class job_new_archive
     Public Function savejob()
         Dim ret = True
         Dim ds As New DataSet
-        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
+        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=YOUR_PASSWORD")
         Dim da As New SqlClient.SqlDataAdapter("Select * from scheduled_jobs", conn)
         ' This loads the table's primary key. Without it, Rows.Find below throws because the table
         ' has no key.
@@ -192,7 +192,7 @@ Public Class job_new_graveyard
     Public Function savejob()
         Dim ret = True
         Dim ds As New DataSet
-        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=<password>")
+        Dim conn As New SqlClient.SqlConnection("Data Source=.\SQLExpress;Initial Catalog=AMDB1;Persist Security Info=True;User ID=prog_archivemanager;Password=YOUR_PASSWORD")
         Dim da As New SqlClient.SqlDataAdapter("Select * from scheduled_jobs", conn)
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
         Dim cb As New SqlClient.SqlCommandBuilder(da)
