@@ -829,6 +829,12 @@ Partial Public Class JobScheduleEngine
             End If
             job.run = dsrow!run
             dsrow!running = job.running
+            job.chk_del_empty = dsrow!delete_empty
+            job.chk_del_temp = dsrow!delete_temp
+            job.chk_move = dsrow!move_files
+            job.chk_progavoid = dsrow!program_avoid
+            job.chk_shortcuts = dsrow!create_shortcuts
+            job.chk_use_mod = dsrow!use_modified
             dsrow.EndEdit()
             update = True
         Next

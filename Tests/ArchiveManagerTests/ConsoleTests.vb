@@ -332,20 +332,28 @@ Public Class ConsoleTests
     <Test()>
     Public Sub Job12_EditAndStopARunningJob()
         Exec("INSERT INTO running_jobs (job_name, job_source, text2, files_processed, files_checked, Utilization, program_avoid, delete_empty, delete_temp, create_shortcuts, move_files, use_modified, run, running, job_username) VALUES ('runner', @p0, 'Archive', 1, 2, 'Normal', 1, 0, 1, 1, 1, 1, 1, 1, 'svc')", Unc & "\src")
+        'The archive engine the job service runs under that name, which takes the row at each tick.
+        Dim service As New JobService.JobScheduleEngine
+        Dim job As New JobService.scheduled_engine_archive With {.jobname = "runner", .chk_move = True}
+        service.running_jobs.Add(job)
+        Dim tick = Sub() GetType(JobService.JobScheduleEngine).GetMethod("update_progress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(service, Nothing)
         Dim f As New form_edit_running
         f.jobname = "runner"
         f.Show()
         CType(Ctl(f, "lstbx_utilization"), ListBox).SelectedItem = "Trickle"
         CType(Ctl(f, "chkbx_move"), CheckBox).Checked = False
         Press(f, "btn_apply")
+        tick()
+        Assert.AreEqual({3500, False, True}, {job.wait, job.chk_move, job.chk_shortcuts})
         For i As Integer = 1 To 2
             Dim s As New form_stop_running_job
             s.jobname = "runner"
             s.Show()
             Press(s, "btn_stop")
         Next
-        Dim job As DataRow = Query("SELECT * FROM running_jobs").Rows(0)
-        Assert.AreEqual({"Trickle", False, False}, {job("Utilization"), job("move_files"), job("run")})
+        tick()
+        Dim row As DataRow = Query("SELECT * FROM running_jobs").Rows(0)
+        Assert.AreEqual({"Trickle", False, False, False}, {row("Utilization"), row("move_files"), row("run"), job.run})
         Assert.AreEqual({"Job updated", "The job has been marked for cancelation", "The job is already stopping"}, Messages)
     End Sub
 
