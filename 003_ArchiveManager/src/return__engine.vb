@@ -45,6 +45,13 @@ Public Class return__engine
             System.Threading.Thread.Sleep(wait)
             Try
                 If chk_return = False Then
+                    If file.ToLower.EndsWith(".bat") Then
+                        'a recall script names the archived file's original place on its first line, where its shortcut stands
+                        Dim reader As New System.IO.StreamReader(file)
+                        Dim origfile As String = reader.ReadLine().Remove(0, 4)
+                        reader.Close()
+                        System.IO.File.Delete(origfile & ".lnk")
+                    End If
                     System.IO.File.Delete(file)
                 ElseIf Not file.ToLower.EndsWith(".bat") Then
                     'the recall script beside the file names its original place on its first line

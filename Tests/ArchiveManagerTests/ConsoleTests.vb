@@ -394,9 +394,11 @@ Public Class ConsoleTests
     End Sub
 
     <Test()>
-    Public Sub ReturnFilesUntickedDeletesTheFilesAfterAWarning()
+    Public Sub Job14_DeleteRemovesTheFilesAndTheirShortcutsAfterAWarning()
         Directory.CreateDirectory(Share & "/a/gone")
         File.WriteAllText(Share & "/a/gone/report.doc", "data")
+        File.WriteAllText(Share & "/a/gone/report.doc.bat", "REM " & Unc & "\src\gone.doc" & vbCrLf & "REM x" & vbCrLf)
+        File.WriteAllText(Share & "/src/gone.doc.lnk", "shortcut")
         Dim f As New form_delete_archive_subfolder
         f.current_archive = Unc & "\a"
         f.Show()
@@ -405,7 +407,7 @@ Public Class ConsoleTests
         list.SelectedItem = list.Items.Cast(Of String).Single(Function(x) x.EndsWith("gone"))
         Press(f, "btn_delete")
         Assert.That(WaitFor(Function() Not f.delete_engine.running))
-        Assert.IsFalse(Directory.Exists(Share & "/a/gone"))
+        Assert.IsFalse(Directory.Exists(Share & "/a/gone") Or File.Exists(Share & "/src/gone.doc.lnk"))
         StringAssert.StartsWith("You have chosen to delete an archive subfolder", Messages.Single)
     End Sub
 
