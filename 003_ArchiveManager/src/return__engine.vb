@@ -19,13 +19,6 @@ Public Class return__engine
         errors = 0
         status = "Processing"
         process_folder(subfolder)
-        If run Then
-            Try
-                System.IO.Directory.Delete(subfolder)
-            Catch ex As Exception
-                errors = errors + 1
-            End Try
-        End If
         If run = False Then
             status = "Stopped"
         ElseIf errors = 0 Then
@@ -45,19 +38,11 @@ Public Class return__engine
             System.Threading.Thread.Sleep(wait)
             Try
                 If chk_return = False Then
-                    If file.ToLower.EndsWith(".bat") Then
-                        'a recall script names the archived file's original place on its first line, where its shortcut stands
-                        Dim reader As New System.IO.StreamReader(file)
-                        Dim origfile As String = reader.ReadLine().Remove(0, 4)
-                        reader.Close()
-                        System.IO.File.Delete(origfile & ".lnk")
-                    End If
+                    'the archived file's shortcut stands at the original place its recall script names
+                    If file.ToLower.EndsWith(".bat") Then System.IO.File.Delete(original_of(file) & ".lnk")
                     System.IO.File.Delete(file)
                 ElseIf Not file.ToLower.EndsWith(".bat") Then
-                    'the recall script beside the file names its original place on its first line
-                    Dim reader As New System.IO.StreamReader(file & ".bat")
-                    Dim origfile As String = reader.ReadLine().Remove(0, 4)
-                    reader.Close()
+                    Dim origfile As String = original_of(file & ".bat")
                     Dim target As String = origfile
                     Dim i As Integer = 1
                     Do While System.IO.File.Exists(target) And i <= 10
@@ -74,13 +59,22 @@ Public Class return__engine
         Next
         For Each dir As String In System.IO.Directory.GetDirectories(folder)
             process_folder(dir)
-            If run Then
-                Try
-                    System.IO.Directory.Delete(dir)
-                Catch ex As Exception
-                    errors = errors + 1
-                End Try
-            End If
         Next
+        'the emptied folder goes unless the run was stopped
+        If run Then
+            Try
+                System.IO.Directory.Delete(folder)
+            Catch ex As Exception
+                errors = errors + 1
+            End Try
+        End If
     End Sub
+
+    'A recall script names its archived file's original place on its first line, after "REM ".
+    Private Function original_of(ByVal script As String) As String
+        Dim reader As New System.IO.StreamReader(script)
+        Dim origfile As String = reader.ReadLine().Remove(0, 4)
+        reader.Close()
+        Return origfile
+    End Function
 End Class
