@@ -45,9 +45,10 @@ Imports System.ServiceProcess
 
         'If service is already installed, don't prompt for creds.
         Try
-            Dim ctl As ServiceController = New ServiceController("AMJobEngine")
-            Dim status As ServiceControllerStatus = ctl.Status
-            Dim st As ServiceType = ctl.ServiceType
+            Using ctl As ServiceController = New ServiceController("AMJobEngine")
+                Dim status As ServiceControllerStatus = ctl.Status
+                Dim st As ServiceType = ctl.ServiceType
+            End Using
         Catch ex As Exception
             serviceinstalled = True
         End Try
@@ -67,6 +68,8 @@ Imports System.ServiceProcess
             ' is used.
             processInstaller.Account = ServiceAccount.LocalSystem
         End If
+
+        installform.Dispose()
 
         svcInstaller.StartType = ServiceStartMode.Automatic
 
