@@ -44,14 +44,14 @@ Public Class Scheduled_engine_maintenance
     Dim debug As Boolean = False
 
     Public Sub startjob()
+        Dim ImpersonatingContext As WindowsImpersonationContext = Nothing
+        Dim TokenHandle As New IntPtr(0)
         Try
             errorlog.prop_path = InstLoc + "\Maintlog.html"
             errorlog.start_log("Scheduled Maint Job")
             Dim dirs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
             Dim newWindowsIdentity As WindowsIdentity
-            Dim ImpersonatingContext As WindowsImpersonationContext
             Dim Successful As Boolean = True
-            Dim TokenHandle As New IntPtr(0)
             If run = True Then
 
                 TokenHandle = IntPtr.Zero
@@ -134,10 +134,17 @@ Public Class Scheduled_engine_maintenance
             End While
             openedby.maint_job_running = False
         Catch ex As Exception
+            openedby.maint_job_running = False
             errorlog.NewError(ex)
             errorlog.NewSpecificError("Error encountered during maintaince job")
         Finally
             errorlog.end_log()
+            If ImpersonatingContext IsNot Nothing Then
+                ImpersonatingContext.Undo()
+            End If
+            If TokenHandle <> IntPtr.Zero Then
+                Call New Microsoft.Win32.SafeHandles.SafeAccessTokenHandle(TokenHandle).Dispose()
+            End If
         End Try
     End Sub
     Private Sub processfolder(ByVal archivefolder As String, ByVal livefolder As String, ByVal isroot As Boolean, ByVal origroot As String)
@@ -180,7 +187,7 @@ Public Class Scheduled_engine_maintenance
         Thread.Sleep(wait)
         If run.Equals(True) Then
             Dim skipsubdir As Boolean = False
-            Dim sourcefolder As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
+            Dim sourcefolder As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = New System.Collections.ObjectModel.ReadOnlyCollection(Of String)(New String() {})
             Try
                 sourcefolder = unc_listing.GetDirectories(archivefolder)
             Catch ex As Exception
@@ -344,9 +351,9 @@ Public Class Scheduled_engine_maintenance
 
         Dim newstreamwriter As StreamWriter
         Dim shortcutfilename As String = Sourcefile.ToString + ".lnk"
-        Dim filesuffix As String = Sourcefile.Remove(0, Sourcefile.LastIndexOf("."))
+        Dim filesuffix As String = IO.Path.GetExtension(Sourcefile)
         Dim sourcefiletrim As String
-        Dim lastcharacter As Integer = Sourcefile.LastIndexOf(".")
+        Dim lastcharacter As Integer = Sourcefile.Length - filesuffix.Length
         Dim lengthoffullfile As Integer = Sourcefile.Length
         Dim lengthofextension As Integer = lengthoffullfile - lastcharacter
         sourcefiletrim = Sourcefile.Remove(lastcharacter, lengthofextension)
@@ -437,7 +444,7 @@ Public Class Scheduled_engine_maintenance
         batchfileText(66) = Chr(34) + sourcefile5 + Chr(34)
         batchfileText(67) = "goto end"
         batchfileText(68) = ":alternate6"
-        batchfileText(69) = "REM Fetching file from archive- please wait"
+        batchfileText(69) = "if exist " + Chr(34) + sourcefile6 + Chr(34) + " goto alternate7"
         batchfileText(70) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + sourcefile6
         batchfileText(71) = "REM Deleting copy from archive- please wait"
         batchfileText(72) = "if exist " + Chr(34) + sourcefile6 + Chr(34) + " del " + Chr(34) + dest + Chr(34) + " /f"
@@ -447,7 +454,7 @@ Public Class Scheduled_engine_maintenance
         batchfileText(76) = Chr(34) + sourcefile6 + Chr(34)
         batchfileText(77) = "goto end"
         batchfileText(78) = ":alternate7"
-        batchfileText(79) = "REM Fetching file from archive- please wait"
+        batchfileText(79) = "if exist " + Chr(34) + sourcefile7 + Chr(34) + " goto alternate8"
         batchfileText(80) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + sourcefile7
         batchfileText(81) = "REM Deleting copy from archive- please wait"
         batchfileText(82) = "if exist " + Chr(34) + sourcefile7 + Chr(34) + " del " + Chr(34) + dest + Chr(34) + " /f"
@@ -457,7 +464,7 @@ Public Class Scheduled_engine_maintenance
         batchfileText(86) = Chr(34) + sourcefile7 + Chr(34)
         batchfileText(87) = "goto end"
         batchfileText(88) = ":alternate8"
-        batchfileText(89) = "REM Fetching file from archive- please wait"
+        batchfileText(89) = "if exist " + Chr(34) + sourcefile8 + Chr(34) + " goto alternate9"
         batchfileText(90) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + sourcefile8
         batchfileText(91) = "REM Deleting copy from archive- please wait"
         batchfileText(92) = "if exist " + Chr(34) + sourcefile8 + Chr(34) + " del " + Chr(34) + dest + Chr(34) + " /f"
@@ -467,7 +474,7 @@ Public Class Scheduled_engine_maintenance
         batchfileText(96) = Chr(34) + sourcefile8 + Chr(34)
         batchfileText(97) = "goto end"
         batchfileText(98) = ":alternate9"
-        batchfileText(99) = "REM Fetching file from archive- please wait"
+        batchfileText(99) = "if exist " + Chr(34) + sourcefile9 + Chr(34) + " goto alternate10"
         batchfileText(100) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + sourcefile9
         batchfileText(101) = "REM Deleting copy from archive- please wait"
         batchfileText(102) = "if exist " + Chr(34) + sourcefile9 + Chr(34) + " del " + Chr(34) + dest + Chr(34) + " /f"
@@ -512,7 +519,7 @@ Public Class Scheduled_engine_maintenance
         Dim secondcharacterturncated As Integer
 
         Dim trimmedfilename As String = shortcutname.Replace(".lnk", "")
-        closingbackslash = trimmedfilename.LastIndexOf(".")
+        closingbackslash = trimmedfilename.Length - IO.Path.GetExtension(trimmedfilename).Length
         firstcharacterturncated = trimmedfilename.Length
         secondcharacterturncated = firstcharacterturncated - closingbackslash
         firstcharacterturncated = firstcharacterturncated - secondcharacterturncated

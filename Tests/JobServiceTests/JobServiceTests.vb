@@ -366,7 +366,7 @@ Public Class JobServiceTests
     Public Sub MaintenanceMapsArchiveFoldersBackToTheirUncSources()
         Directory.CreateDirectory(Data & "\sub-a")
         Directory.CreateDirectory(Mirror & "\sub-a")
-        Put(Mirror & "\sub-a\f.txt")
+        Put(Mirror & "\sub-a\f.txt", Mirror & "\sub-a\notes")
         File.WriteAllLines(Mirror & "\gone.txt.bat", {"REM " & Data & "\gone.txt", "REM " & Mirror & "\gone.txt", "REM " & Now})
         Dim maintenance As New Scheduled_engine_maintenance
         maintenance.openedby = New JobScheduleEngine
@@ -377,5 +377,11 @@ Public Class JobServiceTests
         StringAssert.StartsWith("REM " & Data & "\sub-a\f.txt", File.ReadAllText(Mirror & "\sub-a\f.txt.bat"))
         StringAssert.Contains("TargetPath=" & Mirror & "\sub-a\f.txt.bat", File.ReadAllText(Data & "\sub-a\f.txt.lnk"))
         Assert.That(Not File.Exists(Mirror & "\gone.txt.bat"), "orphaned script")
+        'A name with no extension; each recalled copy's name is tried only while it is free.
+        Dim script As String() = File.ReadAllLines(Mirror & "\sub-a\notes.bat")
+        StringAssert.Contains("TargetPath=" & Mirror & "\sub-a\notes.bat", File.ReadAllText(Data & "\sub-a\notes.lnk"))
+        For n As Integer = 1 To 9
+            Assert.AreEqual("if exist """ & Data & "\sub-a\notes(Recalled from archive-" & n & ")"" goto alternate" & (n + 1), script(Array.IndexOf(script, ":alternate" & n) + 1))
+        Next
     End Sub
 End Class
