@@ -11,11 +11,15 @@ Public Class maint_error_log
     ''' The key must exist: OpenSubKey returns Nothing otherwise, and the next line then throws
     ''' while the object is being built.
     ''' </summary>
-    Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     ''' <summary>
     ''' Falls back to the current directory when InstLoc is not set.
     ''' </summary>
     Dim InstLoc As String = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
 
 
     ''' <summary>
@@ -73,7 +77,7 @@ Public Class maint_error_log
         Dim sw As New StreamWriter(path, True)
         sw.WriteLine("<p><font face=""Arial"" color=""#0000FF""> Scheduled maintenance run complete - " & My.Computer.Clock.LocalTime & " </font></p>")
         sw.WriteLine("<p><img border=""0"" src=""" & InstLoc & "\footer.bmp"" width=""525"" height=""90"" alt=""Footer only available in locally viewed log files.""></p>")
-        sw.WriteLine("<html></body>")
+        sw.WriteLine("</body></html>")
         sw.Close()
     End Sub
 
