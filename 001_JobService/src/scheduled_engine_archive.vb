@@ -174,7 +174,7 @@ Public Class scheduled_engine_archive
         If run.Equals(True) Then
             Dim archiveatts As FileAttributes
             archiveatts = System.IO.File.GetAttributes(Me.archiveloc)
-            If (archiveatts And FileAttributes.Compressed) = -1 Then
+            If (archiveatts And FileAttributes.Compressed) <> 0 Then
                 compress = True
             End If
 
@@ -309,6 +309,8 @@ Public Class scheduled_engine_archive
             If log_ro = False Then
                 errorlogfile.end_log(CInt(Me.file_count), Me.errorcount, CInt(Me.file_count_moved), file_size_checked / 1024 / 1024, file_size_moved / 1024 / 1024)
             End If
+            If impersonationContext IsNot Nothing Then impersonationContext.Undo()
+            If tokenHandle <> IntPtr.Zero Then Call New Microsoft.Win32.SafeHandles.SafeAccessTokenHandle(tokenHandle).Dispose()
             While Me.prop_oktoclose = False
                 Thread.Sleep(500)
             End While
@@ -523,6 +525,10 @@ Public Class scheduled_engine_archive
             Me.errorcount += 1
             errorlogfile.NewSpecificError("Could not copy " & file.ToString & " to " & fulldestpath.ToString & ". The path is longer than the system supported maximum. Windows limits the maximum length of a path to 248 charactors and filenames to a maximum of 260 charactors")
             error_on_copy = True
+        Catch ex As IO.IOException When (Marshal.GetHRForException(ex) And &HFFFF) = 32
+            Me.errorcount += 1
+            errorlogfile.NewSpecificError("Could not copy " & file.ToString & " to " & fulldestpath.ToString & ". The file is in use by another program.")
+            error_on_copy = True
         Catch ex As IO.IOException
             Me.errorcount += 1
             errorlogfile.NewSpecificError("SERIOUS I/O ERROR OCCURED, ABORTING JOB : File =" & file & ". Check hardware and available disk space in your archive")
@@ -566,21 +572,21 @@ Public Class scheduled_engine_archive
                                     Try
                                         My.Computer.FileSystem.DeleteFile(shortcutfilename)
                                     Catch ex2 As Exception
-                                        errorlogfile.NewError(ex)
+                                        errorlogfile.NewError(ex2)
                                     End Try
                                 End If
                                 If My.Computer.FileSystem.FileExists(batchfilename) Then
                                     Try
                                         My.Computer.FileSystem.DeleteFile(batchfilename)
                                     Catch ex2 As Exception
-                                        errorlogfile.NewError(ex)
+                                        errorlogfile.NewError(ex2)
                                     End Try
                                 End If
                                 If My.Computer.FileSystem.FileExists(fulldestpath) Then
                                     Try
                                         My.Computer.FileSystem.DeleteFile(fulldestpath)
                                     Catch ex2 As Exception
-                                        errorlogfile.NewError(ex)
+                                        errorlogfile.NewError(ex2)
                                     End Try
                                 End If
                             End Try
@@ -682,34 +688,34 @@ Public Class scheduled_engine_archive
         'make the move in the target folder match the original move
         IO.File.SetAttributes(targetfolder, IO.FileAttributes.Normal)
         If (readonliness And FileAttributes.Archive) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.Archive)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.Archive)
         End If
         If (readonliness And FileAttributes.Hidden) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.Hidden)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.Hidden)
         End If
         If (readonliness And FileAttributes.NotContentIndexed) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.NotContentIndexed)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.NotContentIndexed)
         End If
         If (readonliness And FileAttributes.Offline) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.Offline)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.Offline)
         End If
         If (readonliness And FileAttributes.ReadOnly) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.ReadOnly)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.ReadOnly)
         End If
         If (readonliness And FileAttributes.ReparsePoint) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.ReparsePoint)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.ReparsePoint)
         End If
         If (readonliness And FileAttributes.SparseFile) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.SparseFile)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.SparseFile)
         End If
         If (readonliness And FileAttributes.System) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.System)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.System)
         End If
         If (readonliness And FileAttributes.Temporary) <> 0 Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.Temporary)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.Temporary)
         End If
         If compress.Equals(True) Then
-            IO.File.SetAttributes(targetfolder, IO.FileAttributes.Compressed)
+            IO.File.SetAttributes(targetfolder, IO.File.GetAttributes(targetfolder) Or IO.FileAttributes.Compressed)
         End If
 
     End Sub
@@ -720,17 +726,17 @@ Public Class scheduled_engine_archive
         Try
             IO.File.SetAttributes(destination, IO.FileAttributes.Normal)
 
-            If (source_attribs And FileAttributes.Archive) = -1 Then
-                IO.File.SetAttributes(destination, IO.FileAttributes.Archive)
+            If (source_attribs And FileAttributes.Archive) <> 0 Then
+                IO.File.SetAttributes(destination, (IO.File.GetAttributes(destination) And Not IO.FileAttributes.Normal) Or IO.FileAttributes.Archive)
             End If
-            If (source_attribs And FileAttributes.NotContentIndexed) = -1 Then
-                IO.File.SetAttributes(destination, IO.FileAttributes.NotContentIndexed)
+            If (source_attribs And FileAttributes.NotContentIndexed) <> 0 Then
+                IO.File.SetAttributes(destination, (IO.File.GetAttributes(destination) And Not IO.FileAttributes.Normal) Or IO.FileAttributes.NotContentIndexed)
             End If
-            If (source_attribs And FileAttributes.System) = -1 Then
-                IO.File.SetAttributes(destination, IO.FileAttributes.System)
+            If (source_attribs And FileAttributes.System) <> 0 Then
+                IO.File.SetAttributes(destination, (IO.File.GetAttributes(destination) And Not IO.FileAttributes.Normal) Or IO.FileAttributes.System)
             End If
-            If (source_attribs And FileAttributes.Hidden) = -1 Then
-                IO.File.SetAttributes(destination, IO.FileAttributes.Hidden)
+            If (source_attribs And FileAttributes.Hidden) <> 0 Then
+                IO.File.SetAttributes(destination, (IO.File.GetAttributes(destination) And Not IO.FileAttributes.Normal) Or IO.FileAttributes.Hidden)
             End If
 
         Catch ex As Exception
@@ -798,7 +804,7 @@ Public Class scheduled_engine_archive
         'divide start of file into bits
         fileinfo = My.Computer.FileSystem.GetFileInfo(Sourcefile)
         extension = fileinfo.Extension
-        leng = Sourcefile.LastIndexOf(".")
+        leng = Sourcefile.Length - extension.Length
         i = Sourcefile.Length
         Dim i2 As Integer
         i2 = i - leng
@@ -886,7 +892,7 @@ Public Class scheduled_engine_archive
         lines(66) = """" & a5 & """"
         lines(67) = "goto end"
         lines(68) = ":alternate6"
-        lines(69) = "REM Fetching file from archive- please wait"
+        lines(69) = ("if exist """ & a6 & """ goto alternate7")
         lines(70) = "move /Y """ & dest.ToString & """ """ & a6
         lines(71) = "REM Deleting copy from archive- please wait"
         lines(72) = ("if exist """ & a6 & """ del """ & dest & """ /f")
@@ -896,7 +902,7 @@ Public Class scheduled_engine_archive
         lines(76) = """" & a6 & """"
         lines(77) = "goto end"
         lines(78) = ":alternate7"
-        lines(79) = "REM Fetching file from archive- please wait"
+        lines(79) = ("if exist """ & a7 & """ goto alternate8")
         lines(80) = "move /Y """ & dest.ToString & """ """ & a7
         lines(81) = "REM Deleting copy from archive- please wait"
         lines(82) = ("if exist """ & a7 & """ del """ & dest & """ /f")
@@ -906,7 +912,7 @@ Public Class scheduled_engine_archive
         lines(86) = """" & a7 & """"
         lines(87) = "goto end"
         lines(88) = ":alternate8"
-        lines(89) = "REM Fetching file from archive- please wait"
+        lines(89) = ("if exist """ & a8 & """ goto alternate9")
         lines(90) = "move /Y """ & dest.ToString & """ """ & a8
         lines(91) = "REM Deleting copy from archive- please wait"
         lines(92) = ("if exist """ & a8 & """ del """ & dest & """ /f")
@@ -916,7 +922,7 @@ Public Class scheduled_engine_archive
         lines(96) = """" & a8 & """"
         lines(97) = "goto end"
         lines(98) = ":alternate9"
-        lines(99) = "REM Fetching file from archive- please wait"
+        lines(99) = ("if exist """ & a9 & """ goto alternate10")
         lines(100) = "move /Y """ & dest.ToString & """ """ & a9
         lines(101) = "REM Deleting copy from archive- please wait"
         lines(102) = ("if exist """ & a9 & """ del """ & dest & """ /f")
@@ -940,13 +946,13 @@ Public Class scheduled_engine_archive
         'write commands check permissions set for file
         Dim i3 As Integer
         Try
-            Dim sw As New StreamWriter(batchfilename, False)
+            Using sw As New StreamWriter(batchfilename, False)
             For i3 = 0 To lines.Length - 2
                 'a percent sign in a file name must not expand as a batch variable
                 sw.WriteLine(lines(i3).ToString.Replace("%", "%%"))
             Next
 
-            sw.Close()
+            End Using
 
             IO.File.SetAttributes(batchfilename, IO.FileAttributes.Normal)
             IO.File.SetAttributes(batchfilename, IO.FileAttributes.NotContentIndexed)
@@ -970,7 +976,7 @@ Public Class scheduled_engine_archive
         Dim vali2 As Integer
         Dim inx As Integer
 
-        i = origfile.LastIndexOf(".")
+        i = origfile.Length - IO.Path.GetExtension(origfile).Length
         vali = origfile.Length
         inx = vali - i
         vali2 = vali - inx
@@ -1027,7 +1033,7 @@ Public Class scheduled_engine_archive
             Case ".cfg"
                 icon = archiveloc & "\iconfiles\system.ico"
             Case ".config"
-                icon = archiveloc & "\system\EXCEL.ico"
+                icon = archiveloc & "\iconfiles\system.ico"
             Case ".csv"
                 icon = archiveloc & "\iconfiles\EXCEL.ico"
             Case ".doc"
