@@ -59,11 +59,12 @@ Public Class scheduled_engine_graveyard
     Dim LOGON32_PROVIDER_DEFAULT As Integer = 0
 
     Sub New()
-        ' The key must exist, or regKey is Nothing and the next line throws. Opening it writable
-        ' also requires write access to the key.
-        regKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+        ' The key must exist, or regKey is Nothing and the next line throws. Opening it read-only
+        ' requires only read access to the key.
+        regKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
         ' InstLoc falls back to the current directory when the value is missing.
         InstLoc = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
+        regKey.Close()
         iconpath = InstLoc.ToString & "\iconfiles"
     End Sub
 
@@ -80,9 +81,9 @@ Public Class scheduled_engine_graveyard
 
 
         Dim returnvalue As Boolean = True
+        Dim impersonatedUser As WindowsImpersonationContext = Nothing
         If run Then
             Dim newIdentity As WindowsIdentity
-            Dim impersonatedUser As WindowsImpersonationContext
             Dim tokenHandle As New System.IntPtr(0)
             ' This is an interactive logon (type 2) with the default provider, and a nonzero
             ' result means a token was returned. If the logon fails, the job stops rather than
@@ -92,6 +93,7 @@ Public Class scheduled_engine_graveyard
                 ' Valid Windows account returned a token.
                 ' Call WindowsIdentity to create the impersonated user.
                 newIdentity = New WindowsIdentity(tokenHandle)
+                Call New Microsoft.Win32.SafeHandles.SafeAccessTokenHandle(tokenHandle).Dispose()
                 ' Impersonate the user.
                 impersonatedUser = newIdentity.Impersonate()
                 ' Set the current running context to the impersonated user.
@@ -141,6 +143,7 @@ Public Class scheduled_engine_graveyard
 
 
         lbl_status = "Processing"
+        If run Then
         Try
             Dim filecollection As ReadOnlyCollection(Of String)
             filecollection = My.Computer.FileSystem.GetFiles(source)
@@ -153,7 +156,9 @@ Public Class scheduled_engine_graveyard
                 ' In the root, markers are only checked for orphans and icon files stay in place.
                 ' Every other file goes to graveyardfile.
                 If product.Extension.ToString.ToLower.Equals(".bat") Then
-                    CheckOrphanedBatch(file)
+                    If System.IO.File.Exists(file) Then
+                        CheckOrphanedBatch(file)
+                    End If
                 Else
                     If Not product.Extension.ToString.ToLower.Equals(".ico") Then
                         graveyardfile(file, destination, archivedate)
@@ -167,6 +172,7 @@ Public Class scheduled_engine_graveyard
             errorcount = errorcount + 1
             errorlogfile.NewSpecificError("Error accessing root locations, job terminating : " & ex.Message)
         End Try
+        End If
         'process any folders in root
 
 
@@ -200,6 +206,9 @@ Public Class scheduled_engine_graveyard
             ' Sizes are reported in whole megabytes. For example, 5,767,168 bytes is 5.5, which
             ' CLng rounds to 6.
             errorlogfile.end_log(CInt(file_count), errorcount, CInt(file_count_moved), CLng(file_size_checked / 1024 / 1024), CLng(file_size_moved / 1024 / 1024))
+        End If
+        If impersonatedUser IsNot Nothing Then
+            impersonatedUser.Undo()
         End If
         ' The thread polls every half second until another thread sets prop_oktoclose, and the
         ' status fields stay readable meanwhile.
@@ -307,6 +316,9 @@ Public Class scheduled_engine_graveyard
         Dim filename As String
         Dim destfilepath As String
         Dim propfile As New IO.FileInfo(file)
+        If Not propfile.Exists Then
+            Exit Sub
+        End If
         ' A file is counted as checked before any move, so the checked totals include files that
         ' later fail or stay in place.
         file_size_checked = file_size_checked + propfile.Length
@@ -348,8 +360,6 @@ Public Class scheduled_engine_graveyard
                 Select Case graveyarddate < archivedate
                     Case True 'process relocation
 
-                        file_count_moved = file_count_moved + 1
-                        file_size_moved = file_size_moved + propfile.Length
                         If System.IO.File.Exists(destfilepath) Then
                             destfilepath = shortcutname(destfilepath)
                         End If
@@ -358,6 +368,8 @@ Public Class scheduled_engine_graveyard
                         ' failed move keeps the marker for a later run.
                         System.IO.File.SetAttributes(file, FileAttributes.Normal)
                         My.Computer.FileSystem.MoveFile(file, destfilepath)
+                        file_count_moved = file_count_moved + 1
+                        file_size_moved = file_size_moved + propfile.Length
                         System.IO.File.SetAttributes(vbscriptname, FileAttributes.Normal)
                         My.Computer.FileSystem.DeleteFile(vbscriptname)
 
