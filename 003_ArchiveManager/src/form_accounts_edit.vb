@@ -10,8 +10,8 @@ Public Class form_accounts_edit
         Me.txtbx_username.Text = rowToEdit.Item("saved_username")
 
         'for security best practice clear the existing entered information when reloaded.
-        Me.txtbx_password1.Text = "xxxxx"
-        Me.txtbx_password2.Text = "xxxxx"
+        Me.txtbx_password1.Text = ""
+        Me.txtbx_password2.Text = ""
 
     End Sub
 

@@ -120,11 +120,16 @@ Public Class ConsoleTests
         Ctl(ed, "txtbx_password2").Text = "changed"
         Press(ed, "btn_save")
         Assert.AreEqual("changed", Crypt.Decrypt(Query("SELECT saved_password FROM accounts WHERE saved_username = 'alice'").Rows(0)(0)))
+        'Saved again without retyping it, the password stays.
+        Pick(Ctl(v, "ListBox1"), "alice")
+        Press(v, "btn_edit")
+        Press(Opened(Of form_accounts_edit)(), "btn_save")
+        Assert.AreEqual("changed", Crypt.Decrypt(Query("SELECT saved_password FROM accounts WHERE saved_username = 'alice'").Rows(0)(0)))
 
         Pick(Ctl(v, "ListBox1"), "alice")
         Press(v, "btn_delete")
         Assert.AreEqual(0, Query("SELECT * FROM accounts WHERE saved_username = 'alice'").Rows.Count)
-        Assert.AreEqual({"Account added", "Password reset", "Are you sure you wish to delete the selected account?"}, Messages)
+        Assert.AreEqual({"Account added", "Password reset", "The passwords are invalid or do not match, please check and try again.", "Are you sure you wish to delete the selected account?"}, Messages)
     End Sub
 
     <Test()>
