@@ -104,7 +104,9 @@ Public Class form_delete_archive_subfolder
             btn_cancel.Enabled = False
             btn_delete.Text = "Stop"
         Else
-            lstbx_archives.Enabled = True
+            If btn_cancel.Enabled = False Then
+                lstbx_archives.Enabled = True
+            End If
             btn_cancel.Enabled = True
             btn_delete.Text = "Start"
         End If
