@@ -25,6 +25,7 @@ Public Class form_edit_running
 
             'No longer there, close
             Me.Close()
+            Exit Sub
         Else
             'Yes, load data
             r = Me.AmdB1DataSet.running_jobs.Rows.Find(jobname)
@@ -62,6 +63,7 @@ Public Class form_edit_running
 
         'First see if the job is still there
         If Me.AmdB1DataSet.running_jobs.Rows.Find(jobname) Is Nothing Then
+            Timer1.Stop()
             MessageBox.Show("The job has ended", "Job Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         Else
