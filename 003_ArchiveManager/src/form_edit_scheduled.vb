@@ -255,7 +255,7 @@ Public Class form_edit_scheduled
             Date_string = CType(Me.lstbx_once.Value, String)
             Dim index, length As Integer
             'store the date part of a once date from the datetime picker
-            index = Date_string.LastIndexOf(" ")
+            index = Date_string.IndexOf(" ")
             If index > -1 Then
                 length = Date_string.Length
                 length = length - index
