@@ -32,8 +32,10 @@ Public Class form_exclusions
                     ' Cell 0 is the Path column, so Find matches the path against the table's
                     ' primary key, and the table must have one.
                     Dim mydatarow As DataRow = Me.AmdB1DataSet.exclusions.Rows.Find(Me.ExclusionsDataGridView.SelectedRows(0).Cells(0).Value)
-                    mydatarow.Delete()
-                    mydatarow.EndEdit()
+                    If mydatarow IsNot Nothing Then
+                        mydatarow.Delete()
+                        mydatarow.EndEdit()
+                    End If
                     ' Sends the pending deletion to the database.
                     Me.ExclusionsTableAdapter.Update(Me.AmdB1DataSet.exclusions)
                     Me.AmdB1DataSet.exclusions.AcceptChanges()
@@ -42,6 +44,8 @@ Public Class form_exclusions
                     Me.ExclusionsTableAdapter.Fill(Me.AmdB1DataSet.exclusions)
                     MessageBox.Show("Exclusion removed", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                MessageBox.Show("No exclusion selected", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             MessageBox.Show("No exclusion selected", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
