@@ -14,7 +14,7 @@ Public Class ConsoleTests
     Public Sub Prepare()
         settings = Query("SELECT * FROM settings")
         server = Query("SELECT * FROM notify_servers")
-        For Each folder As String In {"a", "src", "excl", "grave"}
+        For Each folder As String In {"a", "src", "excl", "excl2", "grave"}
             Directory.CreateDirectory(Share & "/" & folder)
         Next
         Exec("UPDATE settings SET _txtvalue = @p0 WHERE _setting = 'archivelocation'", Unc & "\a")
@@ -182,7 +182,14 @@ Public Class ConsoleTests
         CType(Ctl(f, "ExclusionsDataGridView"), DataGridView).Rows(0).Selected = True
         Press(f, "Button2")
         Assert.AreEqual(0, Query("SELECT * FROM exclusions").Rows.Count)
-        Assert.AreEqual({"The location appears to be invalid", "Exclusion added", "The exclusion already exists, or the location is excluded by a higher level exclusion", "Are you sure you want to remove the selected exclusion?", "Exclusion removed"}, Messages)
+
+        'A folder whose name begins another's neither covers it nor is covered by it.
+        Ctl(a, "txtbx_path").Text = Unc & "\excl2"
+        Press(a, "btn_save")
+        Ctl(a, "txtbx_path").Text = Unc & "\excl"
+        Press(a, "btn_save")
+        Assert.AreEqual(2, Query("SELECT * FROM exclusions").Rows.Count)
+        Assert.AreEqual({"The location appears to be invalid", "Exclusion added", "The exclusion already exists, or the location is excluded by a higher level exclusion", "Are you sure you want to remove the selected exclusion?", "Exclusion removed", "Exclusion added", "Exclusion added"}, Messages)
     End Sub
 
     <Test()>
