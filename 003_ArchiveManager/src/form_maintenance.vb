@@ -24,6 +24,10 @@ Public Class form_maintenance
             chkbx_deletesync.Checked = AmdB1DataSet.settings.Rows.Find("maint_deletesyncenabled").Item("_boolvalue")
             chkbx_deletesyncdelete.Checked = AmdB1DataSet.settings.Rows.Find("maint_deletesyncdelete").Item("_boolvalue")
 
+            ' Until a user is saved the list keeps its first account selected.
+            Dim maint_user As String = AmdB1DataSet.settings.Rows.Find("maint_user").Item("_txtvalue").ToString
+            If maint_user <> "" Then lstbx_username.SelectedValue = maint_user
+
             ' Called directly because loading an unchecked value raises no CheckedChanged.
             setpage()
         End If
