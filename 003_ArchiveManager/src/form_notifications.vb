@@ -71,7 +71,10 @@ Public Class form_notifications
     Private Sub Button13_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         'Verify data and save email settings
         Dim ok As Boolean = True
-        If ok = True And txtbx_notifyserver.Text.Trim.Equals("") Then ok = False
+        If ok = True And txtbx_notifyserver.Text.Trim.Equals("") Then
+            MessageBox.Show("You must enter a mail server name", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ok = False
+        End If
         ' The item text "Specified" must match the list entry; with nothing selected the test is
         ' false, so no login is required.
         If ok = True And lstbx_notifyauth.SelectedItem = "Specified" AndAlso (txtbx_notifyusername.Text.Trim.Equals("") Or txtbx_notifypassword.Text.Trim.Equals("")) Then
