@@ -9,7 +9,7 @@ Public Class form_welcome
     ''' Field initializers run when the form is constructed, so this key must already exist under
     ''' HKLM. If it is missing, the next line throws and the form cannot be built.
     ''' </summary>
-    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Private InstLoc As String = CStr(regKey.GetValue("InstLoc", "C:\Program Files\Archive Manager"))
     Public btn_attach_show As Boolean = False
     Public btn_users_show As Boolean = False
@@ -123,6 +123,7 @@ Public Class form_welcome
         ' Only the settings table is saved here. Changes made without disposing the form are lost.
         Me.SettingsTableAdapter.Update(Me.AmdB1DataSet.settings)
         Me.AmdB1DataSet.settings.AcceptChanges()
+        regKey.Close()
     End Sub
 
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
