@@ -1,8 +1,8 @@
 Imports System.IO
 Public Class main
     Public version As Integer = 0
-    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
-    Dim InstLoc As String = regKey.GetValue("InstLoc", "C:\Program Files\Archive Manager")
+    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
+    Dim InstLoc As String = If(regKey Is Nothing, "C:\Program Files\Archive Manager", regKey.GetValue("InstLoc", "C:\Program Files\Archive Manager"))
     Dim refreshing As Boolean = False
     Public expiredtrial As Boolean = False
 
@@ -15,7 +15,7 @@ Public Class main
                 schedjobServiceController.Start()
             End If
 
-            schedjobServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+            schedjobServiceController.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromMilliseconds(15000))
         Catch ex As Exception
             MessageBox.Show("The Archive Manager Job Engine service could not be started.")
         End Try
@@ -122,6 +122,7 @@ Public Class main
 
         If refreshing = False Then
             refreshing = True
+            Try
             Dim previousjob1 = ""
             Dim previousjob2 = ""
 
@@ -211,7 +212,9 @@ Public Class main
                 jobrow.Cells("grid2_schedule").Value = scheduledoc
             Next
 
-            refreshing = False
+            Finally
+                refreshing = False
+            End Try
         End If
     End Sub
 
@@ -292,7 +295,7 @@ Public Class main
 
     Private Sub btn_viewlog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If DataGridView2.Rows.Count > 0 Then
+        If DataGridView2.SelectedRows.Count > 0 Then
             If Not DataGridView2.SelectedRows.Item(0) Is Nothing Then
                 Try
                     System.Diagnostics.Process.Start(My.Computer.FileSystem.CurrentDirectory & "\Scheduled\Errorlogs\" & DataGridView2.SelectedRows.Item(0).Cells(1).Value & ".html")
@@ -304,7 +307,7 @@ Public Class main
     End Sub
 
     Private Sub DataGridView1_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentDoubleClick
-        If DataGridView1.Rows.Count > 0 Then
+        If DataGridView1.SelectedRows.Count > 0 Then
             If Not DataGridView1.SelectedRows(0).Cells("job_name").Value.ToString() Is Nothing Then
                 Dim feditrunjob2 As New form_edit_running
                 feditrunjob2.jobname = DataGridView1.SelectedRows(0).Cells("job_name").Value.ToString()
@@ -386,7 +389,7 @@ Public Class main
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        If DataGridView2.Rows.Count > 0 Then
+        If DataGridView2.SelectedRows.Count > 0 Then
             If Not DataGridView2.SelectedRows.Item(0) Is Nothing Then
                 Dim feditsched As New form_edit_scheduled
                 feditsched.jobname = DataGridView2.SelectedRows.Item(0).Cells("grid2_job_name").Value.ToString()
@@ -396,7 +399,7 @@ Public Class main
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        If DataGridView2.Rows.Count > 0 Then
+        If DataGridView2.SelectedRows.Count > 0 Then
             If Not DataGridView2.SelectedRows.Item(0) Is Nothing Then
                 Try
                     System.Diagnostics.Process.Start(InstLoc & "\Scheduled\Errorlogs\" & DataGridView2.SelectedRows.Item(0).Cells("grid2_job_name").Value & ".html")
@@ -409,7 +412,7 @@ Public Class main
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        If DataGridView1.Rows.Count > 0 Then
+        If DataGridView1.SelectedRows.Count > 0 Then
             If Not DataGridView1.SelectedRows(0).Cells("job_name").Value.ToString() Is Nothing Then
                 Dim feditrunjob2 As New form_edit_running
                 feditrunjob2.jobname = DataGridView1.SelectedRows(0).Cells("job_name").Value.ToString()
@@ -421,7 +424,7 @@ Public Class main
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        If DataGridView1.Rows.Count > 0 Then
+        If DataGridView1.SelectedRows.Count > 0 Then
             Dim jobname = DataGridView1.SelectedRows(0).Cells("job_name").Value.ToString()
             If Not jobname Is Nothing Then
                 Dim fstop As New form_stop_running_job()
@@ -436,7 +439,7 @@ Public Class main
     End Sub
 
     Private Sub DataGridView2_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick
-        If DataGridView2.RowCount > 0 Then
+        If DataGridView2.SelectedRows.Count > 0 Then
             If Not DataGridView2.SelectedRows(0) Is Nothing Then
                 Dim feditsched As New form_edit_scheduled
                 feditsched.jobname = DataGridView2.SelectedRows.Item(0).Cells("grid2_job_name").Value.ToString()
