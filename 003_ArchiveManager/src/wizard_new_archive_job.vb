@@ -5,10 +5,10 @@ Imports System.Threading
 Public Class wizard_new_archive_job
     Public version As Integer = 0
     ''' <summary>
-    ''' The key is opened at construction and requested writable, so it must exist in HKLM with
-    ''' write access before the form is created; OpenSubKey returns Nothing for a missing key.
+    ''' The key is opened read-only at construction, so it must exist in HKLM before the form is
+    ''' created; OpenSubKey returns Nothing for a missing key.
     ''' </summary>
-    Dim regKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     ''' <summary>
     ''' Falls back to the default folder when the InstLoc value is absent.
     ''' </summary>
@@ -35,6 +35,10 @@ Public Class wizard_new_archive_job
         ' The default minimum file age is three years, zero months and zero days.
         Years_updown.Value = 3
 
+    End Sub
+
+    Private Sub wizard_new_archive_job_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        regKey.Close()
     End Sub
 
     Private Sub btn_browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_browse.Click
@@ -347,14 +351,14 @@ Public Class wizard_new_archive_job
     Private Function applyschedule(ByVal dsrow As DataRow)
         If lstbx_scheduletype.SelectedItem.Equals("Once") Then
 
-            Dim txt As String = once_date.Value
+            Dim txt As String = once_date.Value.ToShortDateString & " "
 
             Dim updown1 As Integer = txt.LastIndexOf(" ")
             Dim updown2 As Integer = txt.Length
             Dim updown3 As Integer = updown2 - updown1
 
-            ' Keeps the text before the last space of the picker's value as a string and drops the
-            ' rest, so the time chosen below takes the place of the picker's own time.
+            ' Keeps the date part of the picker's value as a string and drops the rest, so the
+            ' time chosen below takes the place of the picker's own time.
             txt = txt.Remove(updown1, updown3)
 
             'now fomrat the time
