@@ -30,8 +30,12 @@ Public Class Scheduled_engine_maintenance
     Dim dest_folder_secinfo As System.Security.AccessControl.DirectorySecurity
     Dim source_folder_secstring, dest_folder_secstring As String
     Dim errorlog As New maint_error_log
-    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Dim InstLoc As String = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
     Public user As String = ""
     Public password As String = ""
     Public domain As String = ""

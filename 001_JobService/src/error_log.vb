@@ -14,11 +14,11 @@ Public Class error_log
     Dim InstLoc As String
 
     Sub New()
-        ' The key is opened writable, although this class only reads from it.
-        regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+        regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
         ' If InstLoc is not stored, the process's current directory is used as the footer image
         ' folder.
         InstLoc = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
+        regKey.Close()
     End Sub
 
     Public Property prop_path() As Object

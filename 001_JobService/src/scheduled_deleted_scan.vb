@@ -11,8 +11,12 @@ Public Class scheduled_deleted_scan
     Public archiveloc As String    ' holds the location files are being moved to
     Public run As Boolean = True   'if this is set to false close down after current item completed
     Public ds As New DataSet   ' hold job settings
-    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Private InstLoc As String = CStr(regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory))  'path is were this archiving service is installed 
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
     Private errorlogfile As New error_log   ' create new error log object for each scan
     Public errorcount As Integer = 0    'incremented for consecutive errors, on successful connection to source_directory count is set back to 0
     Private dt As New DataTable     'hold information on files being checked for

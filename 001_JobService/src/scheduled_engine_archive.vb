@@ -50,8 +50,12 @@ Public Class scheduled_engine_archive
     Public password As String = ""
     Public user As String = ""
     Public domain As String = ""
-    Private regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Private regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Private InstLoc As String = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
     Private iconpath As String = InstLoc.ToString & "\iconfiles"
     Public prop_oktoclose As Boolean = False
     Public debug As Boolean = False

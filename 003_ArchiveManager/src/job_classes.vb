@@ -60,14 +60,18 @@ Public Class job_new_archive
     Public job_text2 As String = "archive"
 
     ''' <summary>
-    ''' The key is opened writable when the object is built. OpenSubKey returns Nothing if the key
+    ''' The key is opened read-only when the object is built. OpenSubKey returns Nothing if the key
     ''' is absent, and the next initializer then throws, so no job object can be created.
     ''' </summary>
-    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     ''' <summary>
     ''' Falls back to the default folder when the InstLoc value is absent.
     ''' </summary>
     Private InstLoc As String = regKey.GetValue("InstLoc", "C:\Program Files\Archive Manager")
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
 
     ''' <summary>
     ''' Returns True whenever it completes. A failure raises an exception and never returns False.
@@ -186,8 +190,12 @@ Public Class job_new_graveyard
     Public job_text1 As String = ""
     Public job_text2 As String = "graveyard"
 
-    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Private regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Private InstLoc As String = regKey.GetValue("InstLoc", "C:\Program Files\Archive Manager")
+
+    Public Sub New()
+        regKey.Close()
+    End Sub
 
     Public Function savejob()
         Dim ret = True
