@@ -297,8 +297,8 @@ Public Class scheduled_deleted_scan
         '' need to work on addressing files named file.1.ext 
         'look for extension
         Dim ext As String
-        ext = Sourcefile.Remove(0, Sourcefile.LastIndexOf("."))
-        Dim extposition As Integer = Sourcefile.LastIndexOf(".")
+        ext = IO.Path.GetExtension(Sourcefile)
+        Dim extposition As Integer = Sourcefile.Length - ext.Length
         Dim origlen As Integer = Sourcefile.Length
         Dim extlen As Integer = origlen - extposition
         Dim filenameremove As String = Sourcefile.Remove(extposition, extlen)
@@ -395,7 +395,7 @@ Public Class scheduled_deleted_scan
         writestring(67) = "goto end"
         ''
         writestring(68) = ":alternate6"
-        writestring(69) = "REM Fetching file from archive- please wait"
+        writestring(69) = "if exist """ & file2check6 & """ goto alternate7"
         writestring(70) = "move /Y " & """" & dest.ToString & """" & " " & """" & file2check6
         writestring(71) = "REM Deleting copy from archive- please wait"
         writestring(72) = "if exist """ & file2check6 & """ del """ & dest & """ /f"
@@ -406,7 +406,7 @@ Public Class scheduled_deleted_scan
         writestring(77) = "goto end"
         '
         writestring(78) = ":alternate7"
-        writestring(79) = "REM Fetching file from archive- please wait"
+        writestring(79) = "if exist """ & file2check7 & """ goto alternate8"
         writestring(80) = "move /Y " & """" & dest.ToString & """" & " " & """" & file2check7
         writestring(81) = "REM Deleting copy from archive- please wait"
         writestring(82) = "if exist """ & file2check7 & """ del """ & dest & """ /f"
@@ -417,7 +417,7 @@ Public Class scheduled_deleted_scan
         writestring(87) = "goto end"
         '
         writestring(88) = ":alternate8"
-        writestring(89) = "REM Fetching file from archive- please wait"
+        writestring(89) = "if exist """ & file2check8 & """ goto alternate9"
         writestring(90) = "move /Y " & """" & dest.ToString & """" & " " & """" & file2check8
         writestring(91) = "REM Deleting copy from archive- please wait"
         writestring(92) = "if exist """ & file2check8 & """ del """ & dest & """ /f"
@@ -428,7 +428,7 @@ Public Class scheduled_deleted_scan
         writestring(97) = "goto end"
         '
         writestring(98) = ":alternate9"
-        writestring(99) = "REM Fetching file from archive- please wait"
+        writestring(99) = "if exist """ & file2check9 & """ goto alternate10"
         writestring(100) = "move /Y " & """" & dest.ToString & """" & " " & """" & file2check9
         writestring(101) = "REM Deleting copy from archive- please wait"
         writestring(102) = "if exist """ & file2check9 & """ del """ & dest & """ /f"
@@ -477,7 +477,7 @@ Public Class scheduled_deleted_scan
         'run code to rebuild shortcut here
         Dim orig_complete As String = origfile.ToString & ".lnk"
         Dim extposition As Integer
-        extposition = origfile.LastIndexOf(".")
+        extposition = origfile.Length - IO.Path.GetExtension(origfile).Length
         Dim origlen As Integer = origfile.Length
         Dim extlen As Integer = origlen - extposition
         Dim filenamelen As Integer = origlen - extlen

@@ -258,9 +258,8 @@ Public Class rebuildengine
         Dim fso As FileInfo = My.Computer.FileSystem.GetFileInfo(Sourcefile)
         Dim filetype As String = fso.Extension
         ' Example: "C:\docs\report.docx" gives filename "C:\docs\report" and filetype ".docx", so
-        ' alternate 1 is "C:\docs\report(Recalled from archive-1).docx". A path with no period
-        ' makes lastperiod -1, and Remove throws.
-        Dim lastperiod As Integer = Sourcefile.LastIndexOf(".")
+        ' alternate 1 is "C:\docs\report(Recalled from archive-1).docx".
+        Dim lastperiod As Integer = Sourcefile.Length - filetype.Length
         Dim length As Integer = Sourcefile.Length
         Dim difference As Integer = length - lastperiod
         Dim filename As String = Sourcefile.Remove(lastperiod, difference)
@@ -356,7 +355,7 @@ Public Class rebuildengine
         batchlines(67) = "goto end"
 
         batchlines(68) = ":alternate6"
-        batchlines(69) = "REM Fetching file from archive- please wait"
+        batchlines(69) = "if exist " + Chr(34) + Sourcefile6 + Chr(34) + " goto alternate7"
         batchlines(70) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + Sourcefile6
         batchlines(71) = "REM Deleting copy from archive- please wait"
         batchlines(72) = "if exist " + Chr(34) + Sourcefile6 + Chr(34) + " del " + Chr(34) + dest.ToString + Chr(34) + " /f"
@@ -367,7 +366,7 @@ Public Class rebuildengine
         batchlines(77) = "goto end"
 
         batchlines(78) = ":alternate7"
-        batchlines(79) = "REM Fetching file from archive- please wait"
+        batchlines(79) = "if exist " + Chr(34) + Sourcefile7 + Chr(34) + " goto alternate8"
         batchlines(80) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + Sourcefile7
         batchlines(81) = "REM Deleting copy from archive- please wait"
         batchlines(82) = "if exist " + Chr(34) + Sourcefile7 + Chr(34) + " del " + Chr(34) + dest.ToString + Chr(34) + " /f"
@@ -378,7 +377,7 @@ Public Class rebuildengine
         batchlines(87) = "goto end"
 
         batchlines(88) = ":alternate8"
-        batchlines(89) = "REM Fetching file from archive- please wait"
+        batchlines(89) = "if exist " + Chr(34) + Sourcefile8 + Chr(34) + " goto alternate9"
         batchlines(90) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + Sourcefile8
         batchlines(91) = "REM Deleting copy from archive- please wait"
         batchlines(92) = "if exist " + Chr(34) + Sourcefile8 + Chr(34) + " del " + Chr(34) + dest.ToString + Chr(34) + " /f"
@@ -389,7 +388,7 @@ Public Class rebuildengine
         batchlines(97) = "goto end"
 
         batchlines(98) = ":alternate9"
-        batchlines(99) = "REM Fetching file from archive- please wait"
+        batchlines(99) = "if exist " + Chr(34) + Sourcefile9 + Chr(34) + " goto alternate10"
         batchlines(100) = "move /Y " + Chr(34) + dest.ToString + Chr(34) + " " + Chr(34) + Sourcefile9
         batchlines(101) = "REM Deleting copy from archive- please wait"
         batchlines(102) = "if exist " + Chr(34) + Sourcefile9 + Chr(34) + " del " + Chr(34) + dest.ToString + Chr(34) + " /f"
@@ -442,9 +441,8 @@ Public Class rebuildengine
         'create the shortcut
         'First figure out what icon to assign to the shortcut
 
-        Dim filetype As String = archivedfile.Remove(0, archivedfile.LastIndexOf("."))
-        ' LastIndexOf returning -1 for a name with no period would make the Remove above throw
-        ' before this point. filetype keeps the leading dot.
+        Dim filetype As String = IO.Path.GetExtension(archivedfile)
+        ' filetype keeps the leading dot.
         Dim iconpath As String = "not set"
 
         ' Matching is case-sensitive, so ".DOCX" finds no icon. Any unlisted extension ends with
