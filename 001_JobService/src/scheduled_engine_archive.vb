@@ -951,10 +951,10 @@ Public Class scheduled_engine_archive
         Dim i3 As Integer
         Try
             Using sw As New StreamWriter(batchfilename, False)
-            For i3 = 0 To lines.Length - 2
-                'a percent sign in a file name must not expand as a batch variable
-                sw.WriteLine(lines(i3).ToString.Replace("%", "%%"))
-            Next
+                For i3 = 0 To lines.Length - 2
+                    'a percent sign in a file name must not expand as a batch variable
+                    sw.WriteLine(lines(i3).ToString.Replace("%", "%%"))
+                Next
 
             End Using
 

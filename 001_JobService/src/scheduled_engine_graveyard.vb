@@ -144,34 +144,34 @@ Public Class scheduled_engine_graveyard
 
         lbl_status = "Processing"
         If run Then
-        Try
-            Dim filecollection As ReadOnlyCollection(Of String)
-            filecollection = My.Computer.FileSystem.GetFiles(source)
-            For Each file In filecollection
-                ' wait is a per-file delay in milliseconds. For example, wait = 100 across 10,000
-                ' files adds about 1,000 seconds.
-                Thread.Sleep(wait)
-                lbl_currentfolder = file.ToString
-                Dim product As FileInfo = My.Computer.FileSystem.GetFileInfo(file)
-                ' In the root, markers are only checked for orphans and icon files stay in place.
-                ' Every other file goes to graveyardfile.
-                If product.Extension.ToString.ToLower.Equals(".bat") Then
-                    If System.IO.File.Exists(file) Then
-                        CheckOrphanedBatch(file)
+            Try
+                Dim filecollection As ReadOnlyCollection(Of String)
+                filecollection = My.Computer.FileSystem.GetFiles(source)
+                For Each file In filecollection
+                    ' wait is a per-file delay in milliseconds. For example, wait = 100 across 10,000
+                    ' files adds about 1,000 seconds.
+                    Thread.Sleep(wait)
+                    lbl_currentfolder = file.ToString
+                    Dim product As FileInfo = My.Computer.FileSystem.GetFileInfo(file)
+                    ' In the root, markers are only checked for orphans and icon files stay in place.
+                    ' Every other file goes to graveyardfile.
+                    If product.Extension.ToString.ToLower.Equals(".bat") Then
+                        If System.IO.File.Exists(file) Then
+                            CheckOrphanedBatch(file)
+                        End If
+                    Else
+                        If Not product.Extension.ToString.ToLower.Equals(".ico") Then
+                            graveyardfile(file, destination, archivedate)
+                        End If
                     End If
-                Else
-                    If Not product.Extension.ToString.ToLower.Equals(".ico") Then
-                        graveyardfile(file, destination, archivedate)
+                    If run = False Then
+                        Exit For
                     End If
-                End If
-                If run = False Then
-                    Exit For
-                End If
-            Next
-        Catch ex As Exception
-            errorcount = errorcount + 1
-            errorlogfile.NewSpecificError("Error accessing root locations, job terminating : " & ex.Message)
-        End Try
+                Next
+            Catch ex As Exception
+                errorcount = errorcount + 1
+                errorlogfile.NewSpecificError("Error accessing root locations, job terminating : " & ex.Message)
+            End Try
         End If
         'process any folders in root
 

@@ -123,94 +123,94 @@ Public Class main
         If refreshing = False Then
             refreshing = True
             Try
-            Dim previousjob1 = ""
-            Dim previousjob2 = ""
+                Dim previousjob1 = ""
+                Dim previousjob2 = ""
 
-            If DataGridView1.SelectedRows.Count > 0 Then
-                previousjob1 = DataGridView1.SelectedRows(0).Cells("job_name").Value
-            End If
-            If DataGridView2.SelectedRows.Count > 0 Then
-                previousjob2 = DataGridView2.SelectedRows(0).Cells("grid2_job_name").Value
-            End If
-
-
-            Scheduled_jobsTableAdapter.Fill(AmdB1DataSet.scheduled_jobs)
-            Running_jobsTableAdapter.Fill(AmdB1DataSet.running_jobs)
-
-            If previousjob1.Equals("") = False Then
-                For Each row1 As DataGridViewRow In DataGridView1.Rows
-                    If row1.Cells("job_name").Value.Equals(previousjob1) = True Then
-                        DataGridView1.Rows.Item(DataGridView1.Rows.IndexOf(row1)).Selected = True
-                    End If
-                Next
-            End If
-
-            If previousjob2.Equals("") = False Then
-                For Each row2 As DataGridViewRow In DataGridView2.Rows
-                    If row2.Cells("grid2_job_name").Value.Equals(previousjob2) = True Then
-                        DataGridView2.Rows.Item(DataGridView2.Rows.IndexOf(row2)).Selected = True
-                    End If
-
-                    If row2.Cells("grid2_lastrunresult").Value.ToString.ToLower.Equals("errors") Then
-                        row2.Cells("grid2_statusicon").Value = My.Resources.Resources.icon_error
-                    ElseIf row2.Cells("grid2_lastrunresult").Value.ToString.ToLower.Equals("success") Then
-                        row2.Cells("grid2_statusicon").Value = My.Resources.Resources.icon_success
-                    End If
-                Next
-            End If
-
-
-            'update the schedule documentation
-            Dim scheduledoc As String = ""
-            Dim jobdetailrow As System.Data.DataRow
-            For Each jobrow As DataGridViewRow In DataGridView2.Rows
-                jobdetailrow = AmdB1DataSet.scheduled_jobs.Rows.Find(jobrow.Cells("grid2_job_name").Value)
-                If jobdetailrow("scheduletype").ToString.ToLower.Equals("once") Then
-                    scheduledoc = "Once - " & jobdetailrow(14)
-                ElseIf jobdetailrow("scheduletype").ToString.ToLower.Equals("weekly") Then
-                    scheduledoc = jobdetailrow(14) & " every "
-                    If jobdetailrow(16).Equals(True) Then
-                        scheduledoc = scheduledoc & " Sunday "
-                    End If
-                    If jobdetailrow(17).Equals(True) Then
-                        scheduledoc = scheduledoc & " Monday "
-                    End If
-                    If jobdetailrow(18).Equals(True) Then
-                        scheduledoc = scheduledoc & " Tuesday "
-                    End If
-                    If jobdetailrow(19).Equals(True) Then
-                        scheduledoc = scheduledoc & " Wednesday "
-                    End If
-                    If jobdetailrow(20).Equals(True) Then
-                        scheduledoc = scheduledoc & " Thursday "
-                    End If
-                    If jobdetailrow(21).Equals(True) Then
-                        scheduledoc = scheduledoc & " Friday "
-                    End If
-                    If jobdetailrow(22).Equals(True) Then
-                        scheduledoc = scheduledoc & " Saturday "
-                    End If
-                ElseIf jobdetailrow("scheduletype").ToString.ToLower.Equals("monthly") Then
-                    scheduledoc = "Monthly on the " & jobdetailrow("dayqualifier")
-                    If jobdetailrow(16).Equals(True) Then
-                        scheduledoc = scheduledoc & " Sunday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(17).Equals(True) Then
-                        scheduledoc = scheduledoc & " Monday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(18).Equals(True) Then
-                        scheduledoc = scheduledoc & " Tuesday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(19).Equals(True) Then
-                        scheduledoc = scheduledoc & " Wednesday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(20).Equals(True) Then
-                        scheduledoc = scheduledoc & " Thursday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(21).Equals(True) Then
-                        scheduledoc = scheduledoc & " Friday of each month at " & jobdetailrow(14)
-                    ElseIf jobdetailrow(22).Equals(True) Then
-                        scheduledoc = scheduledoc & " Saturday of each month at " & jobdetailrow(14)
-                    End If
+                If DataGridView1.SelectedRows.Count > 0 Then
+                    previousjob1 = DataGridView1.SelectedRows(0).Cells("job_name").Value
+                End If
+                If DataGridView2.SelectedRows.Count > 0 Then
+                    previousjob2 = DataGridView2.SelectedRows(0).Cells("grid2_job_name").Value
                 End If
 
-                jobrow.Cells("grid2_schedule").Value = scheduledoc
-            Next
+
+                Scheduled_jobsTableAdapter.Fill(AmdB1DataSet.scheduled_jobs)
+                Running_jobsTableAdapter.Fill(AmdB1DataSet.running_jobs)
+
+                If previousjob1.Equals("") = False Then
+                    For Each row1 As DataGridViewRow In DataGridView1.Rows
+                        If row1.Cells("job_name").Value.Equals(previousjob1) = True Then
+                            DataGridView1.Rows.Item(DataGridView1.Rows.IndexOf(row1)).Selected = True
+                        End If
+                    Next
+                End If
+
+                If previousjob2.Equals("") = False Then
+                    For Each row2 As DataGridViewRow In DataGridView2.Rows
+                        If row2.Cells("grid2_job_name").Value.Equals(previousjob2) = True Then
+                            DataGridView2.Rows.Item(DataGridView2.Rows.IndexOf(row2)).Selected = True
+                        End If
+
+                        If row2.Cells("grid2_lastrunresult").Value.ToString.ToLower.Equals("errors") Then
+                            row2.Cells("grid2_statusicon").Value = My.Resources.Resources.icon_error
+                        ElseIf row2.Cells("grid2_lastrunresult").Value.ToString.ToLower.Equals("success") Then
+                            row2.Cells("grid2_statusicon").Value = My.Resources.Resources.icon_success
+                        End If
+                    Next
+                End If
+
+
+                'update the schedule documentation
+                Dim scheduledoc As String = ""
+                Dim jobdetailrow As System.Data.DataRow
+                For Each jobrow As DataGridViewRow In DataGridView2.Rows
+                    jobdetailrow = AmdB1DataSet.scheduled_jobs.Rows.Find(jobrow.Cells("grid2_job_name").Value)
+                    If jobdetailrow("scheduletype").ToString.ToLower.Equals("once") Then
+                        scheduledoc = "Once - " & jobdetailrow(14)
+                    ElseIf jobdetailrow("scheduletype").ToString.ToLower.Equals("weekly") Then
+                        scheduledoc = jobdetailrow(14) & " every "
+                        If jobdetailrow(16).Equals(True) Then
+                            scheduledoc = scheduledoc & " Sunday "
+                        End If
+                        If jobdetailrow(17).Equals(True) Then
+                            scheduledoc = scheduledoc & " Monday "
+                        End If
+                        If jobdetailrow(18).Equals(True) Then
+                            scheduledoc = scheduledoc & " Tuesday "
+                        End If
+                        If jobdetailrow(19).Equals(True) Then
+                            scheduledoc = scheduledoc & " Wednesday "
+                        End If
+                        If jobdetailrow(20).Equals(True) Then
+                            scheduledoc = scheduledoc & " Thursday "
+                        End If
+                        If jobdetailrow(21).Equals(True) Then
+                            scheduledoc = scheduledoc & " Friday "
+                        End If
+                        If jobdetailrow(22).Equals(True) Then
+                            scheduledoc = scheduledoc & " Saturday "
+                        End If
+                    ElseIf jobdetailrow("scheduletype").ToString.ToLower.Equals("monthly") Then
+                        scheduledoc = "Monthly on the " & jobdetailrow("dayqualifier")
+                        If jobdetailrow(16).Equals(True) Then
+                            scheduledoc = scheduledoc & " Sunday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(17).Equals(True) Then
+                            scheduledoc = scheduledoc & " Monday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(18).Equals(True) Then
+                            scheduledoc = scheduledoc & " Tuesday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(19).Equals(True) Then
+                            scheduledoc = scheduledoc & " Wednesday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(20).Equals(True) Then
+                            scheduledoc = scheduledoc & " Thursday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(21).Equals(True) Then
+                            scheduledoc = scheduledoc & " Friday of each month at " & jobdetailrow(14)
+                        ElseIf jobdetailrow(22).Equals(True) Then
+                            scheduledoc = scheduledoc & " Saturday of each month at " & jobdetailrow(14)
+                        End If
+                    End If
+
+                    jobrow.Cells("grid2_schedule").Value = scheduledoc
+                Next
 
             Finally
                 refreshing = False
