@@ -351,15 +351,9 @@ Public Class wizard_new_archive_job
     Private Function applyschedule(ByVal dsrow As DataRow)
         If lstbx_scheduletype.SelectedItem.Equals("Once") Then
 
-            Dim txt As String = once_date.Value.ToShortDateString & " "
-
-            Dim updown1 As Integer = txt.LastIndexOf(" ")
-            Dim updown2 As Integer = txt.Length
-            Dim updown3 As Integer = updown2 - updown1
-
-            ' Keeps the date part of the picker's value as a string and drops the rest, so the
-            ' time chosen below takes the place of the picker's own time.
-            txt = txt.Remove(updown1, updown3)
+            ' Keeps the date part of the picker's value as a string, so the time chosen below takes
+            ' the place of the picker's own time.
+            Dim txt As String = once_date.Value.ToShortDateString
 
             'now fomrat the time
 
