@@ -517,15 +517,15 @@ Public Class Scheduled_engine_maintenance
         Return newbatchfile
     End Function
     Private Function create_shortcut(ByVal shortcutname As String, ByVal batchfilename As String)
-        Dim closingbackslash As Integer
+        Dim lastperiod As Integer
         Dim filetype As String
         Dim firstcharacterturncated As Integer
         Dim secondcharacterturncated As Integer
 
         Dim trimmedfilename As String = shortcutname.Replace(".lnk", "")
-        closingbackslash = trimmedfilename.Length - IO.Path.GetExtension(trimmedfilename).Length
+        lastperiod = trimmedfilename.Length - IO.Path.GetExtension(trimmedfilename).Length
         firstcharacterturncated = trimmedfilename.Length
-        secondcharacterturncated = firstcharacterturncated - closingbackslash
+        secondcharacterturncated = firstcharacterturncated - lastperiod
         firstcharacterturncated = firstcharacterturncated - secondcharacterturncated
         filetype = trimmedfilename.Remove(0, firstcharacterturncated).ToLower
         Dim fileicon As String = "not set"
