@@ -1092,7 +1092,7 @@ Partial Public Class JobScheduleEngine
     Private Sub end_log() 'Writes end log
         Dim outfile As New StreamWriter(schedulederrorlog, True)
         outfile.WriteLine("<p><font face=" & Chr(34) & "Arial" & Chr(34) & " color=" & Chr(34) & "#0000FF" & Chr(34) & "> Service stopped at - " & My.Computer.Clock.LocalTime & " </font></p>")
-        outfile.WriteLine("/<html></body>")
+        outfile.WriteLine("</body></html>")
         outfile.Close()
     End Sub
     Private Sub postcomment(ByVal comment As String) 'Post a comment into the log file

@@ -80,7 +80,7 @@ Public Class error_log
         ' The footer points to an absolute local file under InstLoc, so it only shows where that
         ' folder can be reached.
         writer.WriteLine("<p><img border=""0"" src=""" & InstLoc + "\footer.bmp"" width=""525"" height=""90"" alt=""Footer only available in locally viewed log files.""></p>")
-        writer.WriteLine("<html></body>")
+        writer.WriteLine("</body></html>")
 
         writer.Close()
     End Sub
