@@ -40,14 +40,14 @@ Public Class form_exclusions_add
                     ' A case-insensitive prefix test: an existing "\\srv\data" blocks a new
                     ' "\\srv\data\x". An identical path also matches, so duplicates are rejected.
                     index = txtbx_path.Text.ToLower.IndexOf(myRow("_path").ToString.ToLower)
-                    If index = 0 AndAlso IsSameOrUnder(txtbx_path.Text, myRow("_path").ToString) Then
+                    If index = 0 AndAlso EndsAtFolder(txtbx_path.Text, myRow("_path").ToString) Then
                         subRowsHandle = True
                     End If
                     'are there any existing exclusions that will be fully covered by the new entry?
                     index = myRow("_path").ToString.ToLower.IndexOf(txtbx_path.Text.ToLower.ToLower)
                     ' Covered rows are only collected here and deleted after the loop, so the Rows
                     ' collection is not changed while it is being enumerated.
-                    If index = 0 AndAlso IsSameOrUnder(myRow("_path").ToString, txtbx_path.Text) Then
+                    If index = 0 AndAlso EndsAtFolder(myRow("_path").ToString, txtbx_path.Text) Then
                         'if so, add them to an array so we can delete them later
                         subRows.Add(myRow)
                     End If
@@ -87,10 +87,9 @@ Public Class form_exclusions_add
 
     End Sub
 
-    Private Function IsSameOrUnder(ByVal child As String, ByVal parent As String) As Boolean
-        child = child.ToLower
-        parent = parent.ToLower
-        If child.IndexOf(parent) <> 0 Then Return False
+    ' For a child path that begins with parent (the callers' index = 0): True where that prefix
+    ' is the whole path or ends at a folder, so \srv\data covers \srv\data\x but not \srv\data2.
+    Private Function EndsAtFolder(ByVal child As String, ByVal parent As String) As Boolean
         Return child.Length = parent.Length OrElse parent.EndsWith("\") OrElse child.Chars(parent.Length) = "\"c
     End Function
 End Class
