@@ -666,7 +666,7 @@ Public Class scheduled_engine_archive
 
     End Sub
 
-    Private Function alternate_name(ByVal filename As String)
+    Friend Shared Function alternate_name(ByVal filename As String)
         'get preceeding path
         'seperate the filename part
         'parse increasing numbers onto filename until file with that name does not exist

@@ -361,7 +361,7 @@ Public Class scheduled_engine_graveyard
                     Case True 'process relocation
 
                         If System.IO.File.Exists(destfilepath) Then
-                            destfilepath = shortcutname(destfilepath)
+                            destfilepath = scheduled_engine_archive.alternate_name(destfilepath)
                         End If
 
                         ' The file is moved before its marker and shortcut are deleted, so a
@@ -382,6 +382,9 @@ Public Class scheduled_engine_graveyard
             Else ' move files without batch locations
                 ' A file with no marker beside it is moved regardless of any date. It is not added
                 ' to file_count_moved or file_size_moved.
+                If System.IO.File.Exists(destfilepath) Then
+                    destfilepath = scheduled_engine_archive.alternate_name(destfilepath)
+                End If
                 System.IO.File.SetAttributes(file, FileAttributes.Normal)
                 My.Computer.FileSystem.MoveFile(file, destfilepath)
             End If

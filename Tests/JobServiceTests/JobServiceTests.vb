@@ -157,8 +157,12 @@ Public Class JobServiceTests
         Run("a21", "archive", Data, Mirror, Now.AddYears(-1))
         Run("g21early", "graveyard", Mirror, Grave, Now.AddDays(-1))
         Assert.That(File.Exists(Mirror & "\old.txt") And Not File.Exists(Grave & "\old.txt"))
+        'A name already taken in the graveyard, for a file with its script and for one without.
+        File.WriteAllText(Grave & "\old.txt", "y")
+        File.WriteAllText(Grave & "\loose.txt", "y")
+        Put(Mirror & "\loose.txt")
         Run("g21", "graveyard", Mirror, Grave, Now.AddMinutes(1))
-        Assert.That(File.Exists(Grave & "\old.txt"))
+        Assert.That(File.Exists(Grave & "\(2)old.txt") And File.Exists(Grave & "\(2)loose.txt"))
         Assert.That(Not File.Exists(Mirror & "\old.txt") And Not File.Exists(Mirror & "\old.txt.bat") And Not File.Exists(Data & "\old.txt.lnk"))
     End Sub
 
