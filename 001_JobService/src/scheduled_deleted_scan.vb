@@ -57,6 +57,7 @@ Public Class scheduled_deleted_scan
 
             Dim waitfor As Integer = 0
             Dim count As Integer = 0
+            Dim skipped As Boolean = False
 
             ' locate source folders to be monitored by jobsource and match to archive files
             Do While count < ds.Tables("scheduled_jobs").Rows.Count
@@ -75,12 +76,15 @@ Public Class scheduled_deleted_scan
                 If run.Equals(True) And My.Computer.FileSystem.DirectoryExists(dr("job_source")).Equals(True) Then
                     new_folder(dr("job_source").ToString, waitfor, dr("job_source").ToString)
                     'check for new source folders if not found to back to the service
+                Else
+                    skipped = True
                 End If
 
                 count += 1
             Loop
-            'deletes backup files and bat files which no longer have links back to them
-            If deletefiles.Equals(True) Then
+            'deletes backup files and bat files which no longer have links back to them, once every source
+            'has been scanned without an error
+            If deletefiles.Equals(True) And skipped.Equals(False) And errorcount.Equals(0) Then
                 Dim drcheckfiles As DataRow
                 For Each drcheckfiles In dt.Rows
                     If drcheckfiles("found").Equals(False) Then

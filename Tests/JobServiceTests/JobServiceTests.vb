@@ -214,6 +214,21 @@ Public Class JobServiceTests
         StringAssert.Contains("Found files", Log("DeletedFileScan.html"))
     End Sub
 
+    <Test()>
+    Public Sub TheDeletedFileScanPurgesNothingWhileASourceIsOffline()
+        Directory.CreateDirectory(Mirror)
+        File.WriteAllText(Mirror & "\b.txt", "x")
+        Dim scan As New scheduled_deleted_scan With {.openedby = New JobScheduleEngine, .deletefiles = True}
+        scan.filestocheck.Add(Mirror & "\b.txt")
+        Dim jobs As DataTable = scan.ds.Tables.Add("scheduled_jobs")
+        jobs.Columns.Add("job_utilization")
+        jobs.Columns.Add("job_source")
+        jobs.Rows.Add("High", Data)
+        jobs.Rows.Add("High", "\\" & Host & "\jsmissing")
+        scan.startscan()
+        Assert.That(File.Exists(Mirror & "\b.txt"))
+    End Sub
+
     'A one-message SMTP server on port 25 of this machine; gives the session as it was received.
     Private Function Smtp() As Threading.Tasks.Task(Of String)
         Dim listener As New TcpListener(IPAddress.IPv6Any, 25)
