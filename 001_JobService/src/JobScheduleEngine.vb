@@ -227,10 +227,10 @@ Partial Public Class JobScheduleEngine
         Next
         get_final_stats_all()
         Running_jobsTableAdapter.Fill(DataSet1.running_jobs)
-        For Each running As scheduled_engine_archive In running_jobs
+        For Each running As scheduled_engine_graveyard In running_jobs_graveyard
             running.run = False
         Next
-        For Each running As scheduled_engine_archive In running_jobs
+        For Each running As scheduled_engine_graveyard In running_jobs_graveyard
             While running.running = True
                 System.Threading.Thread.Sleep(1000)
             End While

@@ -229,6 +229,18 @@ Public Class JobServiceTests
         Assert.That(File.Exists(Mirror & "\b.txt"))
     End Sub
 
+    <Test()>
+    Public Sub StopEndsARunningGraveyardJobBeforeItReturns()
+        Directory.CreateDirectory(Mirror)
+        Put(Enumerable.Range(1, 10).Select(Function(i) Mirror & "\g" & i & ".txt").ToArray)
+        Started()
+        svc.create_new_scheduled_engine(Now.AddMinutes(1), False, False, True, True, True, True, Grave, "gstop", Mirror, "Low", New ArrayList({".txt"}), New ArrayList, Environment.UserName, Crypt.Encrypt("pw"), "graveyard", Archive)
+        Dim job As Object = svc.running_jobs_graveyard(0)
+        Assert.That(WaitFor(Function() Directory.GetFiles(Grave).Length > 0))
+        StopService()
+        Assert.That(Not job.running)
+    End Sub
+
     'A one-message SMTP server on port 25 of this machine; gives the session as it was received.
     Private Function Smtp() As Threading.Tasks.Task(Of String)
         Dim listener As New TcpListener(IPAddress.IPv6Any, 25)
