@@ -161,7 +161,7 @@ Partial Public Class JobScheduleEngine
 #End Region
 
     Protected Overrides Sub OnStart(ByVal args() As String)
-        Dim constring As String = "Data Source=.\SQLExpress;Initial Catalog=AMDB1;Integrated Security=False;Persist Security Info=True;User ID=prog_archivemanager;Password=YOUR_PASSWORD"
+        Dim constring As String = My.MySettings.Default.AMDB1ConnectionString
         Dim con As New SqlClient.SqlConnection(constring)
         Dim conerror As Boolean = True
         While conerror.Equals(True)
