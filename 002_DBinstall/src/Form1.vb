@@ -163,6 +163,7 @@ Public Class Form1
         ' reported as installed but untested.
         If errors = 0 And success = True Then
             Try
+                myConnection.ConnectionString = "Server=.\SQLEXPRESS;Database=AMDB1;User ID=prog_archivemanager;Password=YOUR_PASSWORD"
                 myConnection.Open()
             Catch ex As Exception
                 EventLog.WriteEntry("ArchiveManager", "Unable to log in as 'prog_archivemanager'. Local SQL Express instance set to Windows Authentication only. Please see the ArchiveManager install guide for instructions on how to enable support for Windows and SQL Authentication on the local SQL Express instance." & ex.Message, EventLogEntryType.Error, 1000)
