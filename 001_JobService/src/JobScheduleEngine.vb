@@ -15,7 +15,7 @@ Partial Public Class JobScheduleEngine
     Public running_jobs_graveyard As New ArrayList
     Public maint_job_running As Boolean = False
     Public running_job_maint As Scheduled_engine_maintenance
-    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Dim InstLoc As String = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
     Dim schedulederrorlog As String = InstLoc & "\serviceerrorlog.html"
     Public version As Integer = 0

@@ -8,7 +8,7 @@ Imports Microsoft.Win32
 Public Class errorlog
 
     Dim path As String
-    Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     Dim InstLoc As String = regKey.GetValue("InstLoc", My.Computer.FileSystem.CurrentDirectory)
 
     Public Property prop_path As Object

@@ -18,11 +18,10 @@ Public Class rebuildengine
 
     Public errorlog As New errorlog
     ''' <summary>
-    ''' The key is opened for writing, so the process needs write access to it under HKLM. If the
-    ''' key is absent, regKey is Nothing and reading InstLoc on the next line throws, so the object
-    ''' cannot be constructed.
+    ''' The key is opened read-only. If the key is absent, regKey is Nothing and reading InstLoc on
+    ''' the next line throws, so the object cannot be constructed.
     ''' </summary>
-    Private regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", True)
+    Private regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\LansaVik\ArchiveManager", False)
     ''' <summary>
     ''' Falls back to the current directory when InstLoc is not set. The error log is written here
     ''' as Migrate.html.
